@@ -7,7 +7,7 @@ Partial Public Class frmTab
     ''' Writes the form fields over the selected Applications row after a Yes. Both buttons are
     ''' disabled first, and this method never re-enables them, not even on No or an empty path.
     ''' </summary>
-    Private Sub btnEditApp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnEditApp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditApp.Click
         Dim BD As ADODB.Connection
         Dim STROKASPROSA As String
         Dim RS As ADODB.Recordset
@@ -110,11 +110,11 @@ Partial Public Class frmTab
         btnDelApp.Enabled = False
     End Sub
 
-    Private Sub btnDelApp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDelApp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelApp.Click
         DelAppReg()
     End Sub
 
-    Private Sub TimerApp_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TimerApp_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerApp.Tick
         AppS()
     End Sub
 

@@ -247,7 +247,7 @@ Partial Public Class frmTab
     ''' Both menu items are enabled only while at least one list item is selected. Deleting and
     ''' starting now therefore act only when a selection exists.
     ''' </summary>
-    Private Sub cnmnuAppReg_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub cnmnuAppReg_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cnmnuAppReg.Opening
 
         If ListAppReg.SelectedItems.Count < 1 Then
 
@@ -263,7 +263,7 @@ Partial Public Class frmTab
 
     End Sub
 
-    Private Sub cnmnuDelAppReg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cnmnuDelAppReg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cnmnuDelAppReg.Click
 
         Call DelAppReg()
 

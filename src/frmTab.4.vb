@@ -12,7 +12,7 @@ Partial Public Class frmTab
     Friend WithEvents cnmnuDelApp As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents cnmnuAppStartNow As System.Windows.Forms.ToolStripMenuItem
 
-    Private Sub ListBud_ItemCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs)
+    Private Sub ListBud_ItemCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs) Handles ListBud.ItemCheck
         ' While AllowCheckBud is False, check changes are neither written to the database nor
         ' copied to ckActive.
         If AllowCheckBud = False Then Exit Sub
@@ -56,14 +56,14 @@ Partial Public Class frmTab
         conBud.Close()
     End Sub
 
-    Private Sub btnAddAppOneTime_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAddAppOneTime_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddAppOneTime.Click
         Dim addForm As New frmAddApp
         addForm.ShowDialog()
         ' The list is refilled whatever the dialog returned, so it always reflects the database.
         Call ListApp_Fill()
     End Sub
 
-    Private Sub cnmnuAppRegStartNow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cnmnuAppRegStartNow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cnmnuAppRegStartNow.Click
         AppRegStartNow()
     End Sub
 
@@ -123,7 +123,7 @@ Partial Public Class frmTab
     ''' <summary>
     ''' Delete and start are offered only when a row of ListApp is selected.
     ''' </summary>
-    Private Sub cnmnuApp_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub cnmnuApp_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cnmnuApp.Opening
         If ListApp.SelectedItems.Count < 1 Then
             cnmnuDelApp.Enabled = False
             cnmnuAppStartNow.Enabled = False
@@ -222,19 +222,19 @@ Partial Public Class frmTab
         End Try
     End Sub
 
-    Private Sub cnmnuDelApp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cnmnuDelApp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cnmnuDelApp.Click
         Call DelApp()
     End Sub
 
-    Private Sub cnmnuAppStartNow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cnmnuAppStartNow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cnmnuAppStartNow.Click
         Call AppStartNow()
     End Sub
 
-    Private Sub TimerAppReg_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TimerAppReg_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerAppReg.Tick
         Call AppRS()
     End Sub
 
-    Private Sub cnmnuAddApp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cnmnuAddApp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cnmnuAddApp.Click
         Dim addForm As New frmAddApp
         addForm.ShowDialog()
         Call ListApp_Fill()

@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmTab
     Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -1699,4 +1715,116 @@ Partial Class frmTab
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents TabControl1 As New System.Windows.Forms.TabControl
+    Friend WithEvents tbOrders As New System.Windows.Forms.TabPage
+    Friend WithEvents txtOrder As New System.Windows.Forms.TextBox
+    Friend WithEvents List1 As New System.Windows.Forms.ListView
+    Friend WithEvents cnmnuList As New System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cnmnuDone As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cnAdd As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cnEdit As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cnDelete As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ckSounds As New System.Windows.Forms.CheckBox
+    Friend WithEvents btnDel As New System.Windows.Forms.Button
+    Friend WithEvents rbNotDone As New System.Windows.Forms.RadioButton
+    Friend WithEvents btnEdit As New System.Windows.Forms.Button
+    Friend WithEvents btnAdd As New System.Windows.Forms.Button
+    Friend WithEvents dtDateTo As New System.Windows.Forms.DateTimePicker
+    Friend WithEvents rbPeriod As New System.Windows.Forms.RadioButton
+    Friend WithEvents rbDate As New System.Windows.Forms.RadioButton
+    Friend WithEvents dtdate As New System.Windows.Forms.DateTimePicker
+    Friend WithEvents rbAll As New System.Windows.Forms.RadioButton
+    Friend WithEvents MenuStrip1 As New System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuSounds As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDatabase As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSave As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRestore As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHide As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLng As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelp As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAbout As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRegister As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tbBirthday As New System.Windows.Forms.TabPage
+    Friend WithEvents btnDelBirth As New System.Windows.Forms.Button
+    Friend WithEvents btnEditBirth As New System.Windows.Forms.Button
+    Friend WithEvents btnAddBirth As New System.Windows.Forms.Button
+    Friend WithEvents GroupBox1 As New System.Windows.Forms.GroupBox
+    Friend WithEvents rbToday As New System.Windows.Forms.RadioButton
+    Friend WithEvents rbNear As New System.Windows.Forms.RadioButton
+    Friend WithEvents rbAllBirth As New System.Windows.Forms.RadioButton
+    Friend WithEvents ListBirth As New System.Windows.Forms.ListView
+    Friend WithEvents cnmnuBirth As New System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cnmnuAddBirth As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cnmnuEditBirth As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cnmnuDelBirth As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cnmnuRemindBirth As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBirthday As New System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuBirth As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAddBirth As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEditBirth As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDelBirth As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRemindBirth As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHideBirth As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tbPeriodicRemind As New System.Windows.Forms.TabPage
+    Friend WithEvents txtBud1 As New System.Windows.Forms.TextBox
+    Friend WithEvents cnmnubud As New System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cnmnuDelBud As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents grpAdd As New System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox2 As New System.Windows.Forms.GroupBox
+    Friend WithEvents btnDelBud As New System.Windows.Forms.Button
+    Friend WithEvents btnEditBud As New System.Windows.Forms.Button
+    Friend WithEvents btnAddBud As New System.Windows.Forms.Button
+    Friend WithEvents Label2 As New System.Windows.Forms.Label
+    Friend WithEvents cmbBud As New System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As New System.Windows.Forms.Label
+    Friend WithEvents txtBud As New System.Windows.Forms.TextBox
+    Friend WithEvents tp6 As New System.Windows.Forms.DateTimePicker
+    Friend WithEvents tp5 As New System.Windows.Forms.DateTimePicker
+    Friend WithEvents tp4 As New System.Windows.Forms.DateTimePicker
+    Friend WithEvents tp3 As New System.Windows.Forms.DateTimePicker
+    Friend WithEvents tp2 As New System.Windows.Forms.DateTimePicker
+    Friend WithEvents tp1 As New System.Windows.Forms.DateTimePicker
+    Friend WithEvents ck1 As New System.Windows.Forms.CheckBox
+    Friend WithEvents ck7 As New System.Windows.Forms.CheckBox
+    Friend WithEvents ck6 As New System.Windows.Forms.CheckBox
+    Friend WithEvents ck5 As New System.Windows.Forms.CheckBox
+    Friend WithEvents ck3 As New System.Windows.Forms.CheckBox
+    Friend WithEvents ck2 As New System.Windows.Forms.CheckBox
+    Friend WithEvents mp1 As New AxMediaPlayer.AxMediaPlayer
+    Friend WithEvents mnuPeriodic As New System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuSound1 As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tbExtApp As New System.Windows.Forms.TabPage
+    Friend WithEvents cnmnuApp As New System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cnmnuAddApp As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cnmnuAppReg As New System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents btnAddAppOneTime As New System.Windows.Forms.Button
+    Friend WithEvents GroupBox3 As New System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox4 As New System.Windows.Forms.GroupBox
+    Friend WithEvents Label5 As New System.Windows.Forms.Label
+    Friend WithEvents Label4 As New System.Windows.Forms.Label
+    Friend WithEvents btnSelectApp As New System.Windows.Forms.Button
+    Friend WithEvents btnAddAppReg As New System.Windows.Forms.Button
+    Friend WithEvents Label3 As New System.Windows.Forms.Label
+    Friend WithEvents MenuStrip2 As New System.Windows.Forms.MenuStrip
+    Friend WithEvents StatusStrip1 As New System.Windows.Forms.StatusStrip
+    Friend WithEvents tsl1 As New System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tslB1 As New System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tslB2 As New System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tslApp As New System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Timer1 As New System.Windows.Forms.Timer
+    Friend WithEvents ni1 As New System.Windows.Forms.NotifyIcon
+    Friend WithEvents cnmnuTray As New System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuAddOrder As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cnmnuShow As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cnmnuHide As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAvtor As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cnmnuExit As New System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TimerBirth As New System.Windows.Forms.Timer
+    Friend WithEvents TimerBud As New System.Windows.Forms.Timer
+    Friend WithEvents SaveFileDialog1 As New System.Windows.Forms.SaveFileDialog
+    Friend WithEvents ofd1 As New System.Windows.Forms.OpenFileDialog
+    Friend WithEvents ofdApp As New System.Windows.Forms.OpenFileDialog
+    Friend WithEvents TimerApp As New System.Windows.Forms.Timer
+    Friend WithEvents TimerAppReg As New System.Windows.Forms.Timer
 End Class

@@ -1,0 +1,70 @@
+Imports System.Linq
+Imports System.Reflection
+Imports System.Threading
+Imports Mono.Data.Sqlite
+
+''' <summary>
+''' What every test starts from: the windows of the test before closed, a fresh budilnik.mdb made
+''' from the schema beside the runner (Application.StartupPath), and the UI culture. Under a
+''' culture other than en-US, cs-CZ and ru-RU the program shows no message box.
+''' </summary>
+Public Module Harness
+    Public LastMessage As String
+
+    Public Sub Fresh(Optional ByVal Culture As String = "de-DE")
+        For Each Open As Form In Application.OpenForms.Cast(Of Form).ToList()
+            Open.Dispose()
+        Next
+        Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo(Culture)
+        budilnik.Module1.PlaySounds = False
+        LastMessage = Nothing
+        Dim Path As String = IO.Path.Combine(Application.StartupPath, "budilnik.mdb")
+        IO.File.Delete(Path)
+        Using CN As New SqliteConnection("Data Source=" & Path)
+            CN.Open()
+            Using Cmd As New SqliteCommand(IO.File.ReadAllText(IO.Path.Combine(Application.StartupPath, "budilnik.sql")), CN)
+                Cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>The first column of the first row of a query on budilnik.mdb.</summary>
+    Public Function Scalar(ByVal SQL As String) As Object
+        Using CN As New SqliteConnection("Data Source=" & IO.Path.Combine(Application.StartupPath, "budilnik.mdb"))
+            CN.Open()
+            Using Cmd As New SqliteCommand(SQL, CN)
+                Return Cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Once a window of the named type is shown, Act runs on it from a timer, so that a modal
+    ''' dialog or message box opened by the code under test is answered. A message box's text is
+    ''' kept in LastMessage.
+    ''' </summary>
+    Public Sub WhenShown(ByVal TypeName As String, ByVal Act As Action(Of Form))
+        Dim Poll As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler Poll.Tick, Sub()
+                                  Dim Found As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(F) F.GetType.Name = TypeName AndAlso F.Visible)
+                                  If Found Is Nothing Then Exit Sub
+                                  Poll.Stop()
+                                  If TypeName = "MessageBoxForm" Then LastMessage = CStr(Found.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Found))
+                                  Act(Found)
+                              End Sub
+        Poll.Start()
+    End Sub
+
+    Public Sub Answer(ByVal Result As DialogResult)
+        WhenShown("MessageBoxForm", Sub(F) F.DialogResult = Result)
+    End Sub
+
+    ''' <summary>Raises a timer's Tick, as its interval does.</summary>
+    Public Sub Tick(ByVal Timer As System.Windows.Forms.Timer)
+        GetType(System.Windows.Forms.Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Timer, {EventArgs.Empty})
+    End Sub
+
+    Public Function OpenForms(ByVal TypeName As String) As List(Of Form)
+        Return Application.OpenForms.Cast(Of Form).Where(Function(F) F.GetType.Name = TypeName).ToList()
+    End Function
+End Module
