@@ -68,8 +68,8 @@ Public Class frmAddOrder
         Next
 
         txtOrder.Text = Recordset.Fields("Order").Value.ToString
-        dtDate.Text = Recordset.Fields("OrderDate").Value.ToString
-        dtTime.Text = Recordset.Fields("OrderTime").Value.ToString
+        dtDate.Value = CDate(Recordset.Fields("OrderDate").Value)
+        dtTime.Value = CDate(Recordset.Fields("OrderTime").Value)
         ' An index past the list end throws ArgumentOutOfRangeException; it is ignored, leaving
         ' the selection made by cmbSound_Fill.
         Try

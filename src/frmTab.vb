@@ -249,47 +249,47 @@ Partial Public Class frmTab
         ' at exactly midnight therefore loads unchecked. ToShortTimeString follows the current
         ' culture.
         If CType(DB.Fields("AppTime1").Value, DateTime).ToShortTimeString <> "0:00" Then
-            dt1.Text = CType(DB.Fields("AppTime1").Value, DateTime).ToShortTimeString
+            dt1.Value = CType(DB.Fields("AppTime1").Value, DateTime)
             dt1.Checked = True
         Else
             ' An unused slot is reset to midnight and unchecked, so no earlier entry's time is
             ' left showing.
-            dt1.Text = (CType("0:00", DateTime)).ToShortTimeString
+            dt1.Value = Today
             dt1.Checked = False
         End If
         If CType(DB.Fields("AppTime2").Value, DateTime).ToShortTimeString <> "0:00" Then
-            dt2.Text = CType(DB.Fields("AppTime2").Value, DateTime).ToShortTimeString
+            dt2.Value = CType(DB.Fields("AppTime2").Value, DateTime)
             dt2.Checked = True
         Else
-            dt2.Text = (CType("0:00", DateTime)).ToShortTimeString
+            dt2.Value = Today
             dt2.Checked = False
         End If
         If CType(DB.Fields("AppTime3").Value, DateTime).ToShortTimeString <> "0:00" Then
-            dt3.Text = CType(DB.Fields("AppTime3").Value, DateTime).ToShortTimeString
+            dt3.Value = CType(DB.Fields("AppTime3").Value, DateTime)
             dt3.Checked = True
         Else
-            dt3.Text = (CType("0:00", DateTime)).ToShortTimeString
+            dt3.Value = Today
             dt3.Checked = False
         End If
         If CType(DB.Fields("AppTime4").Value, DateTime).ToShortTimeString <> "0:00" Then
-            dt4.Text = CType(DB.Fields("AppTime4").Value, DateTime).ToShortTimeString
+            dt4.Value = CType(DB.Fields("AppTime4").Value, DateTime)
             dt4.Checked = True
         Else
-            dt4.Text = (CType("0:00", DateTime)).ToShortTimeString
+            dt4.Value = Today
             dt4.Checked = False
         End If
         If CType(DB.Fields("AppTime5").Value, DateTime).ToShortTimeString <> "0:00" Then
-            dt5.Text = CType(DB.Fields("AppTime5").Value, DateTime).ToShortTimeString
+            dt5.Value = CType(DB.Fields("AppTime5").Value, DateTime)
             dt5.Checked = True
         Else
-            dt5.Text = (CType("0:00", DateTime)).ToShortTimeString
+            dt5.Value = Today
             dt5.Checked = False
         End If
         If CType(DB.Fields("AppTime6").Value, DateTime).ToShortTimeString <> "0:00" Then
-            dt6.Text = CType(DB.Fields("AppTime6").Value, DateTime).ToShortTimeString
+            dt6.Value = CType(DB.Fields("AppTime6").Value, DateTime)
             dt6.Checked = True
         Else
-            dt6.Text = (CType("0:00", DateTime)).ToShortTimeString
+            dt6.Value = Today
             dt6.Checked = False
         End If
         Try
@@ -371,45 +371,45 @@ Partial Public Class frmTab
         txtAppPath.Text = DB.Fields("AppPath").Value
         txtApp.Text = DB.Fields("AppParameters").Value
         If CType(DB.Fields("AppTime1").Value, DateTime).ToShortTimeString <> "0:00" Then
-            dt1.Text = CType(DB.Fields("AppTime1").Value, DateTime).ToShortTimeString
+            dt1.Value = CType(DB.Fields("AppTime1").Value, DateTime)
             dt1.Checked = True
         Else
-            dt1.Text = (CType("0:00", DateTime)).ToShortTimeString
+            dt1.Value = Today
             dt1.Checked = False
         End If
         If CType(DB.Fields("AppTime2").Value, DateTime).ToShortTimeString <> "0:00" Then
-            dt2.Text = CType(DB.Fields("AppTime2").Value, DateTime).ToShortTimeString
+            dt2.Value = CType(DB.Fields("AppTime2").Value, DateTime)
             dt2.Checked = True
         Else
-            dt2.Text = (CType("0:00", DateTime)).ToShortTimeString
+            dt2.Value = Today
             dt2.Checked = False
         End If
         If CType(DB.Fields("AppTime3").Value, DateTime).ToShortTimeString <> "0:00" Then
-            dt3.Text = CType(DB.Fields("AppTime3").Value, DateTime).ToShortTimeString
+            dt3.Value = CType(DB.Fields("AppTime3").Value, DateTime)
             dt3.Checked = True
         Else
-            dt3.Text = (CType("0:00", DateTime)).ToShortTimeString
+            dt3.Value = Today
             dt3.Checked = False
         End If
         If CType(DB.Fields("AppTime4").Value, DateTime).ToShortTimeString <> "0:00" Then
-            dt4.Text = CType(DB.Fields("AppTime4").Value, DateTime).ToShortTimeString
+            dt4.Value = CType(DB.Fields("AppTime4").Value, DateTime)
             dt4.Checked = True
         Else
-            dt4.Text = (CType("0:00", DateTime)).ToShortTimeString
+            dt4.Value = Today
             dt4.Checked = False
         End If
         If CType(DB.Fields("AppTime5").Value, DateTime).ToShortTimeString <> "0:00" Then
-            dt5.Text = CType(DB.Fields("AppTime5").Value, DateTime).ToShortTimeString
+            dt5.Value = CType(DB.Fields("AppTime5").Value, DateTime)
             dt5.Checked = True
         Else
-            dt5.Text = (CType("0:00", DateTime)).ToShortTimeString
+            dt5.Value = Today
             dt5.Checked = False
         End If
         If CType(DB.Fields("AppTime6").Value, DateTime).ToShortTimeString <> "0:00" Then
-            dt6.Text = CType(DB.Fields("AppTime6").Value, DateTime).ToShortTimeString
+            dt6.Value = CType(DB.Fields("AppTime6").Value, DateTime)
             dt6.Checked = True
         Else
-            dt6.Text = (CType("0:00", DateTime)).ToShortTimeString
+            dt6.Value = Today
             dt6.Checked = False
         End If
         Try

@@ -12,9 +12,6 @@ Public Module Harness
     Public LastMessage As String
 
     Public Sub Fresh(Optional ByVal Culture As String = "de-DE")
-        For Each Open As Form In Application.OpenForms.Cast(Of Form).ToList()
-            Open.Dispose()
-        Next
         Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo(Culture)
         budilnik.Module1.PlaySounds = False
         LastMessage = Nothing
@@ -64,7 +61,31 @@ Public Module Harness
         GetType(System.Windows.Forms.Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Timer, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>frmTab shown, as frmStart shows it, on a fresh database.</summary>
+    Public Function ShowMain(Optional ByVal Culture As String = "de-DE") As budilnik.frmTab
+        Fresh(Culture)
+        Dim Main As New budilnik.frmTab
+        Main.Show()
+        Return Main
+    End Function
+
+    ''' <summary>Waits out the last seconds of a minute, so that a check of "this minute" sees the same one.</summary>
+    Public Sub AwayFromMinuteEnd()
+        If Now.Second >= 55 Then Threading.Thread.Sleep((61 - Now.Second) * 1000)
+    End Sub
+
     Public Function OpenForms(ByVal TypeName As String) As List(Of Form)
         Return Application.OpenForms.Cast(Of Form).Where(Function(F) F.GetType.Name = TypeName).ToList()
     End Function
 End Module
+
+''' <summary>Closes the windows a test leaves open.</summary>
+Public MustInherit Class WindowTest
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each Open As Form In Application.OpenForms.Cast(Of Form).ToList()
+            Open.Dispose()
+        Next
+    End Sub
+End Class
