@@ -451,6 +451,17 @@ Partial Public Class frmTab
     End Function
 
     ''' <summary>
+    ''' Deletes the row that SQL selects by its id.
+    ''' </summary>
+    Private Sub DeleteRow(ByVal SQL As String, ByVal Id As Object)
+        Dim CN As Connection = OpenDB()
+        Dim RS As Recordset = OpenRs(CN, SQL, Id)
+        RS.Delete()
+        RS.Close()
+        CN.Close()
+    End Sub
+
+    ''' <summary>
     ''' A Yes/No question in the current culture. Under any other culture no question is shown and
     ''' the answer is No, as for the other deletes of this form.
     ''' </summary>
@@ -596,11 +607,7 @@ Partial Public Class frmTab
         If List1.SelectedItems.Count < 1 Then Exit Sub
         Dim Text As String = List1.SelectedItems(0).SubItems(4).Text
         If Not AskYes("Delete task '" & Text & "'?", "Odstranit úkol '" & Text & "'?", "Удалить задание '" & Text & "'?") Then Exit Sub
-        Dim CN As Connection = OpenDB()
-        Dim RS As Recordset = OpenRs(CN, "SELECT*FROM Orders WHERE OrderID=?", CLng(List1.SelectedItems(0).SubItems(1).Text))
-        RS.Delete()
-        RS.Close()
-        CN.Close()
+        DeleteRow("SELECT*FROM Orders WHERE OrderID=?", CLng(List1.SelectedItems(0).SubItems(1).Text))
         List1_Fill()
     End Sub
 
@@ -740,11 +747,7 @@ Partial Public Class frmTab
         If ListBirth.SelectedItems.Count < 1 Then Exit Sub
         Dim Name As String = ListBirth.SelectedItems(0).SubItems(2).Text
         If Not AskYes("Delete birthday '" & Name & "'?", "Odstranit narozeniny '" & Name & "'?", "Удалить день рождения '" & Name & "'?") Then Exit Sub
-        Dim CN As Connection = OpenDB()
-        Dim RS As Recordset = OpenRs(CN, "SELECT*FROM Birthday WHERE BirthID=?", CInt(ListBirth.SelectedItems(0).SubItems(1).Text))
-        RS.Delete()
-        RS.Close()
-        CN.Close()
+        DeleteRow("SELECT*FROM Birthday WHERE BirthID=?", CInt(ListBirth.SelectedItems(0).SubItems(1).Text))
         ListBirth_Fill()
     End Sub
 
@@ -870,11 +873,7 @@ Partial Public Class frmTab
         If ListBud.SelectedItems.Count < 1 Then Exit Sub
         Dim Text As String = ListBud.SelectedItems(0).SubItems(2).Text
         If Not AskYes("Delete periodic reminder '" & Text & "'?", "Odstranit pravidelnou připomínku '" & Text & "'?", "Удалить периодическое напоминание '" & Text & "'?") Then Exit Sub
-        Dim CN As Connection = OpenDB()
-        Dim RS As Recordset = OpenRs(CN, "SELECT*FROM Regular WHERE BudID=?", CLng(ListBud.SelectedItems(0).SubItems(1).Text))
-        RS.Delete()
-        RS.Close()
-        CN.Close()
+        DeleteRow("SELECT*FROM Regular WHERE BudID=?", CLng(ListBud.SelectedItems(0).SubItems(1).Text))
         ListBud_Fill()
     End Sub
 
