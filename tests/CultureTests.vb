@@ -11,6 +11,8 @@ Public Class CultureTests
     <InlineData("en-US", "Tasks")>
     Public Sub MainWindowShowsTheChosenLanguage(ByVal Culture As String, ByVal TasksTab As String)
         Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo(Culture)
-        Assert.Equal(TasksTab, New frmTab().tbOrders.Text)
+        Using Main As New frmTab
+            Assert.Equal(TasksTab, Main.tbOrders.Text)
+        End Using
     End Sub
 End Class

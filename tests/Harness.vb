@@ -10,6 +10,7 @@ Imports Mono.Data.Sqlite
 ''' </summary>
 Public Module Harness
     Public LastMessage As String
+    Public ReadOnly Answered As New List(Of Form)
 
     Public Sub Fresh(Optional ByVal Culture As String = "de-DE")
         Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo(Culture)
@@ -46,6 +47,7 @@ Public Module Harness
                                   Dim Found As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(F) F.GetType.Name = TypeName AndAlso F.Visible)
                                   If Found Is Nothing Then Exit Sub
                                   Poll.Stop()
+                                  Answered.Add(Found)
                                   If TypeName = "MessageBoxForm" Then LastMessage = CStr(Found.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Found))
                                   Act(Found)
                               End Sub
@@ -79,13 +81,17 @@ Public Module Harness
     End Function
 End Module
 
-''' <summary>Closes the windows a test leaves open.</summary>
+''' <summary>
+''' Closes the windows a test leaves open, and the dialogs and message boxes it answered: a
+''' dialog left to the finalizer would reach its disposed owner there.
+''' </summary>
 Public MustInherit Class WindowTest
     Implements IDisposable
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each Open As Form In Application.OpenForms.Cast(Of Form).ToList()
+        For Each Open As Form In Answered.Concat(Application.OpenForms.Cast(Of Form)).ToList()
             Open.Dispose()
         Next
+        Answered.Clear()
     End Sub
 End Class
