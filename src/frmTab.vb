@@ -245,10 +245,9 @@ Partial Public Class frmTab
         End If
         txtAppPath.Text = DB.Fields("AppPath").Value
         txtApp.Text = DB.Fields("AppParameters").Value
-        ' A slot counts as set only when its short time string differs from "0:00". A time saved
-        ' at exactly midnight therefore loads unchecked. ToShortTimeString follows the current
-        ' culture.
-        If CType(DB.Fields("AppTime1").Value, DateTime).ToShortTimeString <> "0:00" Then
+        ' A slot counts as set only when its time of day is not midnight, the unused slot's 0:00.
+        ' A time saved at exactly midnight therefore loads unchecked.
+        If CType(DB.Fields("AppTime1").Value, DateTime).TimeOfDay <> TimeSpan.Zero Then
             dt1.Value = CType(DB.Fields("AppTime1").Value, DateTime)
             dt1.Checked = True
         Else
@@ -257,35 +256,35 @@ Partial Public Class frmTab
             dt1.Value = Today
             dt1.Checked = False
         End If
-        If CType(DB.Fields("AppTime2").Value, DateTime).ToShortTimeString <> "0:00" Then
+        If CType(DB.Fields("AppTime2").Value, DateTime).TimeOfDay <> TimeSpan.Zero Then
             dt2.Value = CType(DB.Fields("AppTime2").Value, DateTime)
             dt2.Checked = True
         Else
             dt2.Value = Today
             dt2.Checked = False
         End If
-        If CType(DB.Fields("AppTime3").Value, DateTime).ToShortTimeString <> "0:00" Then
+        If CType(DB.Fields("AppTime3").Value, DateTime).TimeOfDay <> TimeSpan.Zero Then
             dt3.Value = CType(DB.Fields("AppTime3").Value, DateTime)
             dt3.Checked = True
         Else
             dt3.Value = Today
             dt3.Checked = False
         End If
-        If CType(DB.Fields("AppTime4").Value, DateTime).ToShortTimeString <> "0:00" Then
+        If CType(DB.Fields("AppTime4").Value, DateTime).TimeOfDay <> TimeSpan.Zero Then
             dt4.Value = CType(DB.Fields("AppTime4").Value, DateTime)
             dt4.Checked = True
         Else
             dt4.Value = Today
             dt4.Checked = False
         End If
-        If CType(DB.Fields("AppTime5").Value, DateTime).ToShortTimeString <> "0:00" Then
+        If CType(DB.Fields("AppTime5").Value, DateTime).TimeOfDay <> TimeSpan.Zero Then
             dt5.Value = CType(DB.Fields("AppTime5").Value, DateTime)
             dt5.Checked = True
         Else
             dt5.Value = Today
             dt5.Checked = False
         End If
-        If CType(DB.Fields("AppTime6").Value, DateTime).ToShortTimeString <> "0:00" Then
+        If CType(DB.Fields("AppTime6").Value, DateTime).TimeOfDay <> TimeSpan.Zero Then
             dt6.Value = CType(DB.Fields("AppTime6").Value, DateTime)
             dt6.Checked = True
         Else
@@ -370,42 +369,42 @@ Partial Public Class frmTab
         End If
         txtAppPath.Text = DB.Fields("AppPath").Value
         txtApp.Text = DB.Fields("AppParameters").Value
-        If CType(DB.Fields("AppTime1").Value, DateTime).ToShortTimeString <> "0:00" Then
+        If CType(DB.Fields("AppTime1").Value, DateTime).TimeOfDay <> TimeSpan.Zero Then
             dt1.Value = CType(DB.Fields("AppTime1").Value, DateTime)
             dt1.Checked = True
         Else
             dt1.Value = Today
             dt1.Checked = False
         End If
-        If CType(DB.Fields("AppTime2").Value, DateTime).ToShortTimeString <> "0:00" Then
+        If CType(DB.Fields("AppTime2").Value, DateTime).TimeOfDay <> TimeSpan.Zero Then
             dt2.Value = CType(DB.Fields("AppTime2").Value, DateTime)
             dt2.Checked = True
         Else
             dt2.Value = Today
             dt2.Checked = False
         End If
-        If CType(DB.Fields("AppTime3").Value, DateTime).ToShortTimeString <> "0:00" Then
+        If CType(DB.Fields("AppTime3").Value, DateTime).TimeOfDay <> TimeSpan.Zero Then
             dt3.Value = CType(DB.Fields("AppTime3").Value, DateTime)
             dt3.Checked = True
         Else
             dt3.Value = Today
             dt3.Checked = False
         End If
-        If CType(DB.Fields("AppTime4").Value, DateTime).ToShortTimeString <> "0:00" Then
+        If CType(DB.Fields("AppTime4").Value, DateTime).TimeOfDay <> TimeSpan.Zero Then
             dt4.Value = CType(DB.Fields("AppTime4").Value, DateTime)
             dt4.Checked = True
         Else
             dt4.Value = Today
             dt4.Checked = False
         End If
-        If CType(DB.Fields("AppTime5").Value, DateTime).ToShortTimeString <> "0:00" Then
+        If CType(DB.Fields("AppTime5").Value, DateTime).TimeOfDay <> TimeSpan.Zero Then
             dt5.Value = CType(DB.Fields("AppTime5").Value, DateTime)
             dt5.Checked = True
         Else
             dt5.Value = Today
             dt5.Checked = False
         End If
-        If CType(DB.Fields("AppTime6").Value, DateTime).ToShortTimeString <> "0:00" Then
+        If CType(DB.Fields("AppTime6").Value, DateTime).TimeOfDay <> TimeSpan.Zero Then
             dt6.Value = CType(DB.Fields("AppTime6").Value, DateTime)
             dt6.Checked = True
         Else
@@ -475,7 +474,7 @@ Partial Public Class frmTab
 
     ''' <summary>
     ''' Clears a list and adds its columns for the current culture, as frmSounds.List1_ini does:
-    ''' the hidden Ck (wide enough for the check box in a check list) and id first.
+    ''' the hidden Ck (in a check list only wide enough for the check box) and id first.
     ''' </summary>
     Private Sub List_ini(ByVal List As ListView, ByVal Id As String, ByVal Widths() As Integer, ByVal En() As String, ByVal Cs() As String, ByVal Ru() As String)
         Dim Names() As String = Nothing
@@ -486,7 +485,7 @@ Partial Public Class frmTab
         If Thread.CurrentThread.CurrentUICulture.ToString = "cs-CZ" Then Names = Cs
         If Thread.CurrentThread.CurrentUICulture.ToString = "ru-RU" Then Names = Ru
         If Names Is Nothing Then Exit Sub
-        List.Columns.Add("Ck", If(List.CheckBoxes, 22, 0), HorizontalAlignment.Left)
+        List.Columns.Add(If(List.CheckBoxes, "", "Ck"), If(List.CheckBoxes, 22, 0), HorizontalAlignment.Left)
         List.Columns.Add(Id, 0, HorizontalAlignment.Left)
         For I As Integer = 0 To Names.Length - 1
             List.Columns.Add(Names(I), Widths(I), HorizontalAlignment.Left)
