@@ -60,8 +60,11 @@ Public Class ApplicationTests
         Main.ListAppReg.Items(0).Checked = False
         Assert.Equal(False, Scalar("SELECT AppAct FROM Applications"))
         Main.txtAppPath.Text = ""
+        Main.dt2.Checked = True
         Main.ListAppReg.Items(0).Selected = True
         Assert.Equal("/usr/bin/touch", Main.txtAppPath.Text)
+        Assert.True(Main.dt1.Checked)
+        Assert.False(Main.dt2.Checked)
         Main.txtAppPath.Text = "/bin/touch"
         Answer(DialogResult.Yes)
         Main.btnEditApp.PerformClick()
