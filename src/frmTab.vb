@@ -688,6 +688,7 @@ Partial Public Class frmTab
     Private Sub mnuLng_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLng.Click
         Dim LngForm As New frmLng
         LngForm.Show()
+        ni1.Visible = False
         Me.Close()
     End Sub
 #End Region
