@@ -1715,116 +1715,116 @@ Partial Class frmTab
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents TabControl1 As New System.Windows.Forms.TabControl
-    Friend WithEvents tbOrders As New System.Windows.Forms.TabPage
-    Friend WithEvents txtOrder As New System.Windows.Forms.TextBox
-    Friend WithEvents List1 As New System.Windows.Forms.ListView
-    Friend WithEvents cnmnuList As New System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents cnmnuDone As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents cnAdd As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents cnEdit As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents cnDelete As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ckSounds As New System.Windows.Forms.CheckBox
-    Friend WithEvents btnDel As New System.Windows.Forms.Button
-    Friend WithEvents rbNotDone As New System.Windows.Forms.RadioButton
-    Friend WithEvents btnEdit As New System.Windows.Forms.Button
-    Friend WithEvents btnAdd As New System.Windows.Forms.Button
-    Friend WithEvents dtDateTo As New System.Windows.Forms.DateTimePicker
-    Friend WithEvents rbPeriod As New System.Windows.Forms.RadioButton
-    Friend WithEvents rbDate As New System.Windows.Forms.RadioButton
-    Friend WithEvents dtdate As New System.Windows.Forms.DateTimePicker
-    Friend WithEvents rbAll As New System.Windows.Forms.RadioButton
-    Friend WithEvents MenuStrip1 As New System.Windows.Forms.MenuStrip
-    Friend WithEvents mnuSounds As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuDatabase As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuSave As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuRestore As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuHide As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuLng As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuHelp As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuAbout As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuRegister As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents tbBirthday As New System.Windows.Forms.TabPage
-    Friend WithEvents btnDelBirth As New System.Windows.Forms.Button
-    Friend WithEvents btnEditBirth As New System.Windows.Forms.Button
-    Friend WithEvents btnAddBirth As New System.Windows.Forms.Button
-    Friend WithEvents GroupBox1 As New System.Windows.Forms.GroupBox
-    Friend WithEvents rbToday As New System.Windows.Forms.RadioButton
-    Friend WithEvents rbNear As New System.Windows.Forms.RadioButton
-    Friend WithEvents rbAllBirth As New System.Windows.Forms.RadioButton
-    Friend WithEvents ListBirth As New System.Windows.Forms.ListView
-    Friend WithEvents cnmnuBirth As New System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents cnmnuAddBirth As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents cnmnuEditBirth As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents cnmnuDelBirth As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents cnmnuRemindBirth As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuBirthday As New System.Windows.Forms.MenuStrip
-    Friend WithEvents mnuBirth As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuAddBirth As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuEditBirth As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuDelBirth As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuRemindBirth As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuHideBirth As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem1 As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents tbPeriodicRemind As New System.Windows.Forms.TabPage
-    Friend WithEvents txtBud1 As New System.Windows.Forms.TextBox
-    Friend WithEvents cnmnubud As New System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents cnmnuDelBud As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents grpAdd As New System.Windows.Forms.GroupBox
-    Friend WithEvents GroupBox2 As New System.Windows.Forms.GroupBox
-    Friend WithEvents btnDelBud As New System.Windows.Forms.Button
-    Friend WithEvents btnEditBud As New System.Windows.Forms.Button
-    Friend WithEvents btnAddBud As New System.Windows.Forms.Button
-    Friend WithEvents Label2 As New System.Windows.Forms.Label
-    Friend WithEvents cmbBud As New System.Windows.Forms.ComboBox
-    Friend WithEvents Label1 As New System.Windows.Forms.Label
-    Friend WithEvents txtBud As New System.Windows.Forms.TextBox
-    Friend WithEvents tp6 As New System.Windows.Forms.DateTimePicker
-    Friend WithEvents tp5 As New System.Windows.Forms.DateTimePicker
-    Friend WithEvents tp4 As New System.Windows.Forms.DateTimePicker
-    Friend WithEvents tp3 As New System.Windows.Forms.DateTimePicker
-    Friend WithEvents tp2 As New System.Windows.Forms.DateTimePicker
-    Friend WithEvents tp1 As New System.Windows.Forms.DateTimePicker
-    Friend WithEvents ck1 As New System.Windows.Forms.CheckBox
-    Friend WithEvents ck7 As New System.Windows.Forms.CheckBox
-    Friend WithEvents ck6 As New System.Windows.Forms.CheckBox
-    Friend WithEvents ck5 As New System.Windows.Forms.CheckBox
-    Friend WithEvents ck3 As New System.Windows.Forms.CheckBox
-    Friend WithEvents ck2 As New System.Windows.Forms.CheckBox
-    Friend WithEvents mp1 As New AxMediaPlayer.AxMediaPlayer
-    Friend WithEvents mnuPeriodic As New System.Windows.Forms.MenuStrip
-    Friend WithEvents mnuSound1 As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents tbExtApp As New System.Windows.Forms.TabPage
-    Friend WithEvents cnmnuApp As New System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents cnmnuAddApp As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents cnmnuAppReg As New System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents btnAddAppOneTime As New System.Windows.Forms.Button
-    Friend WithEvents GroupBox3 As New System.Windows.Forms.GroupBox
-    Friend WithEvents GroupBox4 As New System.Windows.Forms.GroupBox
-    Friend WithEvents Label5 As New System.Windows.Forms.Label
-    Friend WithEvents Label4 As New System.Windows.Forms.Label
-    Friend WithEvents btnSelectApp As New System.Windows.Forms.Button
-    Friend WithEvents btnAddAppReg As New System.Windows.Forms.Button
-    Friend WithEvents Label3 As New System.Windows.Forms.Label
-    Friend WithEvents MenuStrip2 As New System.Windows.Forms.MenuStrip
-    Friend WithEvents StatusStrip1 As New System.Windows.Forms.StatusStrip
-    Friend WithEvents tsl1 As New System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents tslB1 As New System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents tslB2 As New System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents tslApp As New System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents Timer1 As New System.Windows.Forms.Timer
-    Friend WithEvents ni1 As New System.Windows.Forms.NotifyIcon
-    Friend WithEvents cnmnuTray As New System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents mnuAddOrder As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents cnmnuShow As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents cnmnuHide As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuAvtor As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents cnmnuExit As New System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents TimerBirth As New System.Windows.Forms.Timer
-    Friend WithEvents TimerBud As New System.Windows.Forms.Timer
-    Friend WithEvents SaveFileDialog1 As New System.Windows.Forms.SaveFileDialog
-    Friend WithEvents ofd1 As New System.Windows.Forms.OpenFileDialog
-    Friend WithEvents ofdApp As New System.Windows.Forms.OpenFileDialog
-    Friend WithEvents TimerApp As New System.Windows.Forms.Timer
-    Friend WithEvents TimerAppReg As New System.Windows.Forms.Timer
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents tbOrders As System.Windows.Forms.TabPage
+    Friend WithEvents txtOrder As System.Windows.Forms.TextBox
+    Friend WithEvents List1 As System.Windows.Forms.ListView
+    Friend WithEvents cnmnuList As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cnmnuDone As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cnAdd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cnEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cnDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ckSounds As System.Windows.Forms.CheckBox
+    Friend WithEvents btnDel As System.Windows.Forms.Button
+    Friend WithEvents rbNotDone As System.Windows.Forms.RadioButton
+    Friend WithEvents btnEdit As System.Windows.Forms.Button
+    Friend WithEvents btnAdd As System.Windows.Forms.Button
+    Friend WithEvents dtDateTo As System.Windows.Forms.DateTimePicker
+    Friend WithEvents rbPeriod As System.Windows.Forms.RadioButton
+    Friend WithEvents rbDate As System.Windows.Forms.RadioButton
+    Friend WithEvents dtdate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents rbAll As System.Windows.Forms.RadioButton
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuSounds As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDatabase As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRestore As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHide As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLng As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAbout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRegister As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tbBirthday As System.Windows.Forms.TabPage
+    Friend WithEvents btnDelBirth As System.Windows.Forms.Button
+    Friend WithEvents btnEditBirth As System.Windows.Forms.Button
+    Friend WithEvents btnAddBirth As System.Windows.Forms.Button
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbToday As System.Windows.Forms.RadioButton
+    Friend WithEvents rbNear As System.Windows.Forms.RadioButton
+    Friend WithEvents rbAllBirth As System.Windows.Forms.RadioButton
+    Friend WithEvents ListBirth As System.Windows.Forms.ListView
+    Friend WithEvents cnmnuBirth As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cnmnuAddBirth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cnmnuEditBirth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cnmnuDelBirth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cnmnuRemindBirth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBirthday As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuBirth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAddBirth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEditBirth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDelBirth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRemindBirth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHideBirth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tbPeriodicRemind As System.Windows.Forms.TabPage
+    Friend WithEvents txtBud1 As System.Windows.Forms.TextBox
+    Friend WithEvents cnmnubud As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cnmnuDelBud As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents grpAdd As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnDelBud As System.Windows.Forms.Button
+    Friend WithEvents btnEditBud As System.Windows.Forms.Button
+    Friend WithEvents btnAddBud As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents cmbBud As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtBud As System.Windows.Forms.TextBox
+    Friend WithEvents tp6 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents tp5 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents tp4 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents tp3 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents tp2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents tp1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents ck1 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck7 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck6 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck5 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck3 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck2 As System.Windows.Forms.CheckBox
+    Friend WithEvents mp1 As AxMediaPlayer.AxMediaPlayer
+    Friend WithEvents mnuPeriodic As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuSound1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tbExtApp As System.Windows.Forms.TabPage
+    Friend WithEvents cnmnuApp As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cnmnuAddApp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cnmnuAppReg As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents btnAddAppOneTime As System.Windows.Forms.Button
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents btnSelectApp As System.Windows.Forms.Button
+    Friend WithEvents btnAddAppReg As System.Windows.Forms.Button
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents MenuStrip2 As System.Windows.Forms.MenuStrip
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents tsl1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tslB1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tslB2 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tslApp As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents ni1 As System.Windows.Forms.NotifyIcon
+    Friend WithEvents cnmnuTray As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuAddOrder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cnmnuShow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cnmnuHide As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAvtor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cnmnuExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TimerBirth As System.Windows.Forms.Timer
+    Friend WithEvents TimerBud As System.Windows.Forms.Timer
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents ofd1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents ofdApp As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents TimerApp As System.Windows.Forms.Timer
+    Friend WithEvents TimerAppReg As System.Windows.Forms.Timer
 End Class
