@@ -178,7 +178,9 @@ Public Class frmAddOrder
 
 
             If Trim(txtOrder.Text) = "" Then
-                MessageBox.Show("Описание задания не может быть пустым", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                If Thread.CurrentThread.CurrentUICulture.ToString = "en-US" Then MessageBox.Show("Task must have description", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                If Thread.CurrentThread.CurrentUICulture.ToString = "cs-CZ" Then MessageBox.Show("Úkol musí mít popis", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                If Thread.CurrentThread.CurrentUICulture.ToString = "ru-RU" Then MessageBox.Show("Описание задания не может быть пустым", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             End If
 

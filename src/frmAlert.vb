@@ -99,8 +99,8 @@ Public Class frmAlert
                 ' Example: 09:41:50 with index 0 gives 09:56.
                 MyRecordset.Fields("RemindTime").Value = CDate(Now.ToShortTimeString).AddMinutes(15)
             Catch ex As Exception
-                MyConnection.Close()
-                Exit Sub
+                MyRecordset.Fields("RemindDate").Value = CDate(Now.ToShortDateString).AddDays(1)
+                MyRecordset.Fields("RemindTime").Value = CDate(Now.ToShortTimeString).AddMinutes(-1425)
             End Try
         End If
         If cmbPeriod.SelectedIndex = 1 Then
@@ -108,8 +108,8 @@ Public Class frmAlert
             Try
                 MyRecordset.Fields("RemindTime").Value = CDate(Now.ToShortTimeString).AddMinutes(30)
             Catch ex As Exception
-                MyConnection.Close()
-                Exit Sub
+                MyRecordset.Fields("RemindDate").Value = CDate(Now.ToShortDateString).AddDays(1)
+                MyRecordset.Fields("RemindTime").Value = CDate(Now.ToShortTimeString).AddMinutes(-1410)
             End Try
         End If
 

@@ -59,6 +59,8 @@ Partial Public Class frmTab
     Private Sub btnAddAppOneTime_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddAppOneTime.Click
         Dim addForm As New frmAddApp
         addForm.ShowDialog()
+        addForm.Dispose()
+        Sounds_Fill()
         ' The list is refilled whatever the dialog returned, so it always reflects the database.
         Call ListApp_Fill()
     End Sub
@@ -237,6 +239,8 @@ Partial Public Class frmTab
     Private Sub cnmnuAddApp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cnmnuAddApp.Click
         Dim addForm As New frmAddApp
         addForm.ShowDialog()
+        addForm.Dispose()
+        Sounds_Fill()
         Call ListApp_Fill()
     End Sub
 

@@ -590,6 +590,8 @@ Partial Public Class frmTab
         Add = True
         Dim AddForm As New frmAddOrder
         AddForm.ShowDialog()
+        AddForm.Dispose()
+        Sounds_Fill()
         List1_Fill()
     End Sub
 
@@ -599,6 +601,8 @@ Partial Public Class frmTab
         OrderID = CLng(List1.SelectedItems(0).SubItems(1).Text)
         Dim AddForm As New frmAddOrder
         AddForm.ShowDialog()
+        AddForm.Dispose()
+        Sounds_Fill()
         List1_Fill()
     End Sub
 
@@ -627,7 +631,8 @@ Partial Public Class frmTab
 
     ''' <summary>
     ''' Opens an alert for each task not done whose date and time, or reminder date and time, are
-    ''' today and this minute. frmAlert reads the globals when it loads, which Show does at once.
+    ''' today and this minute. frmAlert reads the globals when it loads, which Show does at once;
+    ''' when it closes, the list shows what it stored.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim CN As Connection = OpenDB()
@@ -641,6 +646,7 @@ Partial Public Class frmTab
             If Not IsDBNull(RS.Fields("RemindDate").Value) Then RemindDateTime = CDate(RS.Fields("RemindDate").Value).ToShortDateString & " " & CDate(RS.Fields("RemindTime").Value).ToShortTimeString
             Sound = CInt(RS.Fields("SoundID").Value)
             Dim Alert As New frmAlert
+            AddHandler Alert.FormClosed, Sub() List1_Fill()
             Alert.Show()
             RS.MoveNext()
         Loop
@@ -650,9 +656,11 @@ Partial Public Class frmTab
 #End Region
 
 #Region " Menus and tray "
-    Private Sub mnuSounds_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSounds.Click
+    Private Sub mnuSounds_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSounds.Click, mnuSound1.Click
         Dim SoundsForm As New frmSounds
         SoundsForm.ShowDialog()
+        SoundsForm.Dispose()
+        Sounds_Fill()
     End Sub
 
     Private Sub mnuSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSave.Click
@@ -731,6 +739,7 @@ Partial Public Class frmTab
         Add = True
         Dim BirthForm As New frmAddBirth
         BirthForm.ShowDialog()
+        BirthForm.Dispose()
         ListBirth_Fill()
     End Sub
 
@@ -740,6 +749,7 @@ Partial Public Class frmTab
         BirthID = CInt(ListBirth.SelectedItems(0).SubItems(1).Text)
         Dim BirthForm As New frmAddBirth
         BirthForm.ShowDialog()
+        BirthForm.Dispose()
         ListBirth_Fill()
     End Sub
 
@@ -900,12 +910,6 @@ Partial Public Class frmTab
         Next
         RS.Close()
         CN.Close()
-    End Sub
-
-    Private Sub mnuSound1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSound1.Click
-        Dim SoundsForm As New frmSounds
-        SoundsForm.ShowDialog()
-        Sounds_Fill()
     End Sub
 
     ''' <summary>

@@ -45,4 +45,21 @@ Public Class AlertTests
         Assert.Equal(1, Sounds.List1.Items.Count)
         Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM Sounds WHERE SoundFileName='bell.wav'"))
     End Sub
+
+    ''' <summary>A sound added in the Sounds dialog of the main menu is in the Periodic tab's list once it closes.</summary>
+    <Fact>
+    Public Sub SoundAddedFromTheMainMenuIsInThePeriodicList()
+        Dim Main As frmTab = ShowMain("en-US")
+        WhenShown("frmSounds", Sub(F)
+                                   Dim Sounds As frmSounds = DirectCast(F, frmSounds)
+                                   WhenShown("DialogForm", Sub(D)
+                                                               Sounds.ofd1.FileName = "/sounds/bell.wav"
+                                                               D.DialogResult = DialogResult.OK
+                                                           End Sub)
+                                   Sounds.btnAdd.PerformClick()
+                                   Sounds.btnExit.PerformClick()
+                               End Sub)
+        Main.mnuSounds.PerformClick()
+        Assert.Equal({"ring.wav", "/sounds/bell.wav"}, Main.cmbBud.Items.Cast(Of String))
+    End Sub
 End Class

@@ -108,4 +108,16 @@ Public Class TaskTests
         Tick(Main.Timer1)
         Assert.Equal({"due now"}, OpenForms("frmAlert").Select(Function(F) DirectCast(F, frmAlert).txtOrder.Text))
     End Sub
+
+    ''' <summary>Done in an alert that the minute check opened takes the task out of "Not done" at once.</summary>
+    <Fact>
+    Public Sub DoneInTheTimersAlertRefillsTheList()
+        AwayFromMinuteEnd()
+        Dim Main As frmTab = ShowMain()
+        AddTask(Main, "due now", Now)
+        Main.rbNotDone.Checked = True
+        Tick(Main.Timer1)
+        DirectCast(OpenForms("frmAlert").Single(), frmAlert).btnDone.PerformClick()
+        Assert.Empty(Listed(Main))
+    End Sub
 End Class
