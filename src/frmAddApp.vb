@@ -32,7 +32,8 @@ Public Class frmAddApp
     Try
       cn.Open(DB)
     Catch ex As Exception
-
+      MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+      Exit Sub
     End Try
     rs.Open(str, cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
     While rs.EOF = False
@@ -81,7 +82,8 @@ Public Class frmAddApp
     Try
       cn.Open(DB)
     Catch ex As Exception
-
+      MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+      Exit Sub
     End Try
     rs.Open("Applications", cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic) 'Откроем таблицу
 

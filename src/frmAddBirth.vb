@@ -51,7 +51,8 @@ Public Class frmAddBirth
             Try
                 DbBirth.Open(connetion3) 'krok 1
             Catch eBirth As Exception
-
+                MessageBox.Show(eBirth.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
             End Try
 
             ' BirthID must match an existing row, because the fields are read without checking for
@@ -90,7 +91,8 @@ Public Class frmAddBirth
         Try
             DbBirthday.Open(connetion3) 'krok 1
         Catch eBirthday As Exception
-
+            MessageBox.Show(eBirthday.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
 
         If Add = True Then

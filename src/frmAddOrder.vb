@@ -51,6 +51,8 @@ Public Class frmAddOrder
         Try
             Connection.Open(ConnectionStr)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
 
         Recordset.Open(SQL, Connection, ADODB.CursorTypeEnum.adOpenDynamic, _
@@ -100,7 +102,8 @@ Public Class frmAddOrder
         Try
             Connection.Open(ConnectionStr)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
 
         Recordset.Open(SQL, Connection, ADODB.CursorTypeEnum.adOpenDynamic, _
@@ -156,7 +159,8 @@ Public Class frmAddOrder
                 Try
                     Connection.Open(ConnectionStr)
                 Catch ex As Exception
-
+                    MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
                 End Try
 
                 Recordset.Open("Orders", Connection, ADODB.CursorTypeEnum.adOpenDynamic, _
@@ -197,6 +201,8 @@ Public Class frmAddOrder
             Try
                 Connection.Open(ConnectionStr)
             Catch ex As Exception
+                MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
             End Try
             Recordset.Open(SQL, Connection, ADODB.CursorTypeEnum.adOpenDynamic, _
                     ADODB.LockTypeEnum.adLockOptimistic)

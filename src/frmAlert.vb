@@ -27,10 +27,12 @@ Public Class frmAlert
         Try
             MyConnection.Open(MyConnectionString)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
         MyRecordset.Open(MyQuery, MyConnection, 2, 3)
-        MyFullPath = MyRecordset.Fields("FullPath").Value.ToString
+        ' A task whose sound has been deleted since finds no row and plays nothing.
+        If MyRecordset.EOF = False Then MyFullPath = MyRecordset.Fields("FullPath").Value.ToString
         ' A failed playback is ignored so the reminder text still shows.
         Try
             mp1.AutoStart = True
@@ -87,7 +89,8 @@ Public Class frmAlert
         Try
             MyConnection.Open(MyConnectionString)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
         ' 2 and 3 are the ADODB dynamic cursor and optimistic lock, which are needed so the row
         ' can be edited and saved by Update.
@@ -199,7 +202,8 @@ Public Class frmAlert
         Try
             MyConnection.Open(MyConnectionString)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
         MyRecordset.Open(MyQuery, MyConnection, 2, 3)
         ' Marks the task done before the form closes.

@@ -38,7 +38,7 @@ Public Class frmBirthAlert
     End Sub
     Private Sub PlaySound()
         Dim sndFName As String
-        sndFName = "C:\Program Files\BraroVan s.r.o\Budilnik1.1.3\birthday.wav"
+        sndFName = Application.StartupPath & "\birthday.wav"
         ' Any error raised by the player is ignored, so the window still opens silently.
         Try
             mp1.AutoStart = True

@@ -23,9 +23,9 @@ Public Class frmSounds
         Me.List1.View = View.Details
         Me.List1.GridLines = True
         Me.List1.FullRowSelect = True
-        ' Columns exist only under en-US, cs-CZ or ru-RU. Their order fixes the subitem indexes
-        ' used elsewhere: 0 Ck, 1 SoundID, 2 file name, 3 path.
-        If Threading.Thread.CurrentThread.CurrentUICulture.ToString() = "en-US" Then
+        ' Any culture other than cs-CZ and ru-RU gets the English columns. Their order fixes the
+        ' subitem indexes used elsewhere: 0 Ck, 1 SoundID, 2 file name, 3 path.
+        If Threading.Thread.CurrentThread.CurrentUICulture.ToString() <> "cs-CZ" And Threading.Thread.CurrentThread.CurrentUICulture.ToString() <> "ru-RU" Then
             ' Ck and SoundID have width 0, so they stay hidden but keep their index.
             Me.List1.Columns.Add("Ck", 0, HorizontalAlignment.Left)
             Me.List1.Columns.Add("SoundID", 0, HorizontalAlignment.Left)
@@ -60,6 +60,8 @@ Public Class frmSounds
         Try
             con2.Open(connectstring)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
         rsAlarm.Open(sql_str, con2, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         Dim item As ListViewItem
@@ -102,6 +104,8 @@ Public Class frmSounds
         Try
             con2.Open(connectstring)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
         ' A bare table name opens the whole Sounds table so AddNew can append a row.
         sql_str = "Sounds"
@@ -129,9 +133,9 @@ Public Class frmSounds
         Dim sql_str As String = ""
         Dim rsAlarm As New Recordset
         Dim file_name As String = ""
-        ' Rows are matched by file name (subitem 2), not by SoundID.
+        ' The file name (subitem 2) is shown in the prompt; the row is matched by its full path.
         file_name = List1.SelectedItems(0).SubItems(2).Text
-        If Threading.Thread.CurrentThread.CurrentUICulture.ToString() = "en-US" Then
+        If Threading.Thread.CurrentThread.CurrentUICulture.ToString() <> "cs-CZ" And Threading.Thread.CurrentThread.CurrentUICulture.ToString() <> "ru-RU" Then
             confirm = MessageBox.Show("Delete sound '" & file_name & "?'", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         End If
         If Threading.Thread.CurrentThread.CurrentUICulture.ToString() = "cs-CZ" Then
@@ -145,7 +149,7 @@ Public Class frmSounds
             Exit Sub
         End If
         ' Quotes are doubled, so a name like it's.wav becomes 'it''s.wav' in the SQL literal.
-        sql_str = "SELECT*FROM Sounds WHERE SoundFileName='" & Replace(file_name, "'", "''") & "'"
+        sql_str = "SELECT*FROM Sounds WHERE FullPath='" & Replace(List1.SelectedItems(0).SubItems(3).Text, "'", "''") & "'"
         Dim con2 As New Connection
         Dim connectstring As String = ""
         connectstring = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & _
@@ -153,10 +157,12 @@ Public Class frmSounds
         Try
             con2.Open(connectstring)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
 
         rsAlarm.Open(sql_str, con2, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
-        ' Delete removes only the current record, which is the first row with that name.
+        ' Delete removes only the current record, which is the first row with that path.
         rsAlarm.Delete()
         rsAlarm.Close()
         con2.Close()

@@ -21,6 +21,7 @@ Public Class frmStart
                 System.Threading.Thread.CurrentThread.CurrentUICulture = New System.Globalization.CultureInfo("ru-RU")
             End If
         Catch
+            FileClose(1)
         End Try
         Dim frm1 As New frmTab
         frm1.Show()

@@ -20,9 +20,8 @@ Partial Public Class frmTab
             If System.Threading.Thread.CurrentThread.CurrentUICulture.ToString() = "cs-CZ" Then MessageBox.Show("Není zvolena žádná aplikace pro spouštění ", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
             If System.Threading.Thread.CurrentThread.CurrentUICulture.ToString() = "ru-RU" Then MessageBox.Show("Не выбрано приложение для запуска", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
-            ' Only en-US, cs-CZ and ru-RU get a prompt. Under any other UI culture UserSelect
-            ' stays No, so the edit exits without asking.
-            If System.Threading.Thread.CurrentThread.CurrentUICulture.ToString() = "en-US" Then UserSelect = MessageBox.Show("Edit extenal application  '" & ListAppReg.SelectedItems.Item(0).SubItems(3).Text & "' start?", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+            ' Any UI culture other than cs-CZ and ru-RU gets the English prompt.
+            If System.Threading.Thread.CurrentThread.CurrentUICulture.ToString() <> "cs-CZ" And System.Threading.Thread.CurrentThread.CurrentUICulture.ToString() <> "ru-RU" Then UserSelect = MessageBox.Show("Edit extenal application  '" & ListAppReg.SelectedItems.Item(0).SubItems(3).Text & "' start?", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             If System.Threading.Thread.CurrentThread.CurrentUICulture.ToString() = "cs-CZ" Then UserSelect = MessageBox.Show("Opravit spouštění externí aplikace '" & ListAppReg.SelectedItems.Item(0).SubItems(3).Text & "' ?", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             If System.Threading.Thread.CurrentThread.CurrentUICulture.ToString() = "ru-RU" Then UserSelect = MessageBox.Show("Исправить запуск внешнего приложения'" & ListAppReg.SelectedItems.Item(0).SubItems(3).Text & "' ?", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             If UserSelect = DialogResult.No Then Exit Sub
@@ -34,11 +33,12 @@ Partial Public Class frmTab
             BD = New ADODB.Connection
             ConStr = ""
             ConStr = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\budilnik.mdb;Jet OLEDB:Database Password=<DB_PASSWORD>"
-            ' Errors from Open are discarded, so RS.Open below is the first call to fail when the
-            ' database cannot be opened.
+            ' An Open error is shown and the edit stops there.
             Try
                 BD.Open(ConStr)
             Catch ex As Exception
+                MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
             End Try
             ' A dynamic cursor with optimistic locking makes the row writable. The field changes
             ' reach the table only at RS.Update.
@@ -74,8 +74,7 @@ Partial Public Class frmTab
 
 
     ''' <summary>
-    ''' Deletes the selected entry after a Yes. It exits silently when nothing is selected or the
-    ''' culture has no prompt.
+    ''' Deletes the selected entry after a Yes. It exits silently when nothing is selected.
     ''' </summary>
     Private Sub DelAppReg()
         Dim BD As ADODB.Connection
@@ -84,7 +83,7 @@ Partial Public Class frmTab
         Dim ConStr As String
         Dim UserSelect As DialogResult = DialogResult.No
         If ListAppReg.SelectedItems.Count < 1 Then Exit Sub
-        If System.Threading.Thread.CurrentThread.CurrentUICulture.ToString() = "en-US" Then UserSelect = MessageBox.Show("Delete external application '" & ListAppReg.SelectedItems.Item(0).SubItems(3).Text & "' start?", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+        If System.Threading.Thread.CurrentThread.CurrentUICulture.ToString() <> "cs-CZ" And System.Threading.Thread.CurrentThread.CurrentUICulture.ToString() <> "ru-RU" Then UserSelect = MessageBox.Show("Delete external application '" & ListAppReg.SelectedItems.Item(0).SubItems(3).Text & "' start?", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If System.Threading.Thread.CurrentThread.CurrentUICulture.ToString() = "cs-CZ" Then UserSelect = MessageBox.Show("Odstranit spouštění externí aplikace '" & ListAppReg.SelectedItems.Item(0).SubItems(3).Text & "' ?", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If System.Threading.Thread.CurrentThread.CurrentUICulture.ToString() = "ru-RU" Then UserSelect = MessageBox.Show("Удалить запуск внешнего приложения '" & ListAppReg.SelectedItems.Item(0).SubItems(3).Text & "' ?", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If UserSelect = DialogResult.No Then Exit Sub
@@ -97,6 +96,8 @@ Partial Public Class frmTab
         Try
             BD.Open(ConStr)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
         RS.Open(STROKASPROSA, BD, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         RS.Delete()

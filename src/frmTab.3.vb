@@ -122,7 +122,8 @@ Partial Public Class frmTab
             asd.Open(base)
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
 
         Rs.Open(recordSource, asd, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -132,9 +133,8 @@ Partial Public Class frmTab
             Do Until Rs.EOF
                 Dim AppPath As String = Trim(Rs.Fields("AppPath").Value)
                 Dim AppParameters As String = Trim(Rs.Fields("AppParameters").Value)
-                ' AppSoundID is used directly as an index into FileNames. FileNames must already
-                ' be filled, and every stored ID must fall within its bounds, or this line throws.
-                Dim Bsn As String = FileNames(Rs.Fields("AppSoundID").Value)
+                ' AppSoundID is the position in the sound list; a position past it gives no sound.
+                Dim Bsn As String = SoundFile(Rs.Fields("AppSoundID").Value)
 
                 ' Each row triggers its own AppStart call, so one minute can launch several
                 ' programs in turn.
@@ -175,7 +175,8 @@ Partial Public Class frmTab
             asd.Open(base)
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
 
         Rs.Open(recordSource, asd, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -185,7 +186,7 @@ Partial Public Class frmTab
             Do Until Rs.EOF
                 Dim AppPath As String = Trim(Rs.Fields("AppPath").Value)
                 Dim AppParameters As String = Trim(Rs.Fields("AppParameters").Value)
-                Dim Bsn As String = FileNames(Rs.Fields("AppSoundID").Value)
+                Dim Bsn As String = SoundFile(Rs.Fields("AppSoundID").Value)
 
                 AppStart(AppPath, AppParameters, Bsn)
 

@@ -25,12 +25,14 @@ Partial Public Class frmTab
         Try
             conBud.Open(strConn)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
 
         Dim strRs As String
         Try
-            ' SubItems(1) holds the BudID. Text that CLng cannot convert, or a failed connection,
-            ' lands in the catch, which exits without writing.
+            ' SubItems(1) holds the BudID. Text that CLng cannot convert lands in the catch, which
+            ' exits without writing.
             strRs = "SELECT*FROM Regular WHERE BudID=" & CLng(ListBud.Items(e.Index).SubItems(1).Text)
             ' Cursor type 2 is adOpenDynamic and lock type 3 is adLockOptimistic, which make the
             ' record updatable.
@@ -44,11 +46,11 @@ Partial Public Class frmTab
         Select Case e.CurrentValue
             Case System.Windows.Forms.CheckState.Checked
                 rsBud.Fields("BudAct").Value = False
-                ' ckActive is kept equal to the new BudAct value.
-                ckActive.Checked = False
+                ' ckActive, the editor's box, follows the new BudAct value of the selected item.
+                If ListBud.Items(e.Index).Selected Then ckActive.Checked = False
             Case Else
                 rsBud.Fields("BudAct").Value = True
-                ckActive.Checked = True
+                If ListBud.Items(e.Index).Selected Then ckActive.Checked = True
         End Select
         rsBud.Update()
 
@@ -84,13 +86,15 @@ Partial Public Class frmTab
         Try
             conRs.Open(strConn)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
         rSet.Open(strRs, conRs, 2, 3)
         Dim AppPath As String = Trim(rSet.Fields("AppPath").Value)
         Dim AppParameters As String = Trim(rSet.Fields("AppParameters").Value)
-        ' AppSoundID is used directly as an index, so AppSoundID 2 plays FileNames(2). This line
-        ' is outside any Try, so an out-of-range id throws out of the method.
-        Dim SoundPath As String = FileNames(rSet.Fields("AppSoundID").Value)
+        ' AppSoundID is the position in the sound list, so AppSoundID 2 plays FileNames(2); a
+        ' position past the list gives no sound.
+        Dim SoundPath As String = SoundFile(rSet.Fields("AppSoundID").Value)
         ' The recordset and connection are closed before the launch, so the database is not held
         ' open while the process starts.
         rSet.Close()
@@ -144,9 +148,9 @@ Partial Public Class frmTab
 
         Dim DialogRes As DialogResult = DialogResult.No
 
-        ' Cultures are matched by exact name. For any culture other than en-US, cs-CZ or ru-RU, no
-        ' prompt is shown and DialogRes stays No, so nothing is deleted.
-        If System.Threading.Thread.CurrentThread.CurrentUICulture.ToString = "en-US" Then
+        ' Cultures are matched by exact name. Any culture other than cs-CZ and ru-RU gets the
+        ' English prompt.
+        If System.Threading.Thread.CurrentThread.CurrentUICulture.ToString <> "cs-CZ" And System.Threading.Thread.CurrentThread.CurrentUICulture.ToString <> "ru-RU" Then
             DialogRes = MessageBox.Show("Delete external application '" & ListApp.SelectedItems(0).SubItems(3).Text & "' start?", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         End If
         If System.Threading.Thread.CurrentThread.CurrentUICulture.ToString = "cs-CZ" Then
@@ -169,6 +173,8 @@ Partial Public Class frmTab
         Try
             con.Open(strConn)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
         rs.Open(strRs, con, 2, 3)
         ' Delete followed by Update removes the single row matched by AppID.
@@ -194,12 +200,14 @@ Partial Public Class frmTab
         Try
             conRs.Open(strConn)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
         rs.Open(strRs, conRs, 2, 3)
         Dim AppPath As String = Trim(rs.Fields("AppPath").Value)
         Dim AppParameters As String = Trim(rs.Fields("AppParameters").Value)
-        ' As above, AppSoundID must be a valid FileNames index.
-        Dim SoundPath As String = FileNames(rs.Fields("AppSoundID").Value)
+        ' As above, AppSoundID is a position in FileNames.
+        Dim SoundPath As String = SoundFile(rs.Fields("AppSoundID").Value)
         rs.Close()
         conRs.Close()
         '------------------------------------запускаем---------------------------

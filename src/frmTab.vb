@@ -83,6 +83,8 @@ Partial Public Class frmTab
         Try
             CN.Open(Str_ConnDB)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
         ' The filter and order only shape the recordset used for AddNew. The new row is always
         ' written with AppReg = True, whatever the filter.
@@ -136,7 +138,7 @@ Partial Public Class frmTab
 
     ''' <summary>
     ''' Flips AppAct for the row whose AppID sits in the toggled item's second column, and copies
-    ''' the new value into the editor's active checkbox.
+    ''' the new value into the editor's active checkbox when that item is the selected one.
     ''' </summary>
     Private Sub ListAppReg_ItemCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs) Handles ListAppReg.ItemCheck
         ' ItemCheck also fires when items are checked from code, so while this flag is False a
@@ -152,6 +154,8 @@ Partial Public Class frmTab
         Try
             CN.Open(Str_ConnDB)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
         Try
             ' SubItems(1) must hold the numeric AppID. Text that is not a number throws here, the
@@ -167,10 +171,10 @@ Partial Public Class frmTab
         ' being cleared and the row becomes inactive.
         If e.CurrentValue = System.Windows.Forms.CheckState.Checked Then
 1:          DB.Fields("AppAct").Value = False
-            ckAppAct.Checked = False
+            If ListAppReg.Items(e.Index).Selected Then ckAppAct.Checked = False
         Else
 2:          DB.Fields("AppAct").Value = True
-            ckAppAct.Checked = True
+            If ListAppReg.Items(e.Index).Selected Then ckAppAct.Checked = True
         End If
         DB.Update()
         DB.Close()
@@ -199,6 +203,8 @@ Partial Public Class frmTab
         Try
             CN.Open(Str_ConnDB)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
         DB.Open(Str_SELECT, CN, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         ' Each flag field is read as a Boolean. True checks the matching box and anything else
@@ -325,6 +331,8 @@ Partial Public Class frmTab
         Try
             CN.Open(Str_ConnDB)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
         DB.Open(Str_SELECT, CN, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If DB.Fields("AppAct").Value Then
@@ -461,30 +469,28 @@ Partial Public Class frmTab
     End Sub
 
     ''' <summary>
-    ''' A Yes/No question in the current culture. Under any other culture no question is shown and
-    ''' the answer is No, as for the other deletes of this form.
+    ''' A Yes/No question in the current culture; any culture other than cs-CZ and ru-RU gets En.
     ''' </summary>
     Private Function AskYes(ByVal En As String, ByVal Cs As String, ByVal Ru As String) As Boolean
         Dim UserSelect As DialogResult = DialogResult.No
-        If Thread.CurrentThread.CurrentUICulture.ToString = "en-US" Then UserSelect = MessageBox.Show(En, "", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+        If Thread.CurrentThread.CurrentUICulture.ToString <> "cs-CZ" And Thread.CurrentThread.CurrentUICulture.ToString <> "ru-RU" Then UserSelect = MessageBox.Show(En, "", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If Thread.CurrentThread.CurrentUICulture.ToString = "cs-CZ" Then UserSelect = MessageBox.Show(Cs, "", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If Thread.CurrentThread.CurrentUICulture.ToString = "ru-RU" Then UserSelect = MessageBox.Show(Ru, "", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         Return UserSelect = DialogResult.Yes
     End Function
 
     ''' <summary>
-    ''' Clears a list and adds its columns for the current culture, as frmSounds.List1_ini does:
-    ''' the hidden Ck (in a check list only wide enough for the check box) and id first.
+    ''' Clears a list and adds its columns for the current culture, En for any other than cs-CZ and
+    ''' ru-RU, as frmSounds.List1_ini does: the hidden Ck (in a check list only wide enough for the
+    ''' check box) and id first.
     ''' </summary>
     Private Sub List_ini(ByVal List As ListView, ByVal Id As String, ByVal Widths() As Integer, ByVal En() As String, ByVal Cs() As String, ByVal Ru() As String)
-        Dim Names() As String = Nothing
+        Dim Names() As String = En
         List.Clear()
         List.View = View.Details
         List.FullRowSelect = True
-        If Thread.CurrentThread.CurrentUICulture.ToString = "en-US" Then Names = En
         If Thread.CurrentThread.CurrentUICulture.ToString = "cs-CZ" Then Names = Cs
         If Thread.CurrentThread.CurrentUICulture.ToString = "ru-RU" Then Names = Ru
-        If Names Is Nothing Then Exit Sub
         List.Columns.Add(If(List.CheckBoxes, "", "Ck"), If(List.CheckBoxes, 22, 0), HorizontalAlignment.Left)
         List.Columns.Add(Id, 0, HorizontalAlignment.Left)
         For I As Integer = 0 To Names.Length - 1
@@ -504,6 +510,15 @@ Partial Public Class frmTab
             If CDate(RS.Fields(Prefix & "Time" & I).Value).TimeOfDay <> TimeSpan.Zero Then Text &= CDate(RS.Fields(Prefix & "Time" & I).Value).ToShortTimeString & " "
         Next
         Return Trim(Text)
+    End Function
+
+    ''' <summary>
+    ''' The path at a position in the sound list, or "" for a position past it, as when the sound
+    ''' there has been deleted since.
+    ''' </summary>
+    Private Function SoundFile(ByVal Position As Integer) As String
+        If Position < 0 Or Position >= FileNames.Length Then Return ""
+        Return FileNames(Position)
     End Function
 
     Private Sub frmTab_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -926,7 +941,7 @@ Partial Public Class frmTab
                     If Slot.TimeOfDay <> TimeSpan.Zero And Slot.Hour = Now.Hour And Slot.Minute = Now.Minute Then
                         BudText = CStr(RS.Fields("BudText").Value)
                         BudTime = Slot.ToShortTimeString
-                        BudSoundName = FileNames(RS.Fields("BudSoundID").Value)
+                        BudSoundName = SoundFile(RS.Fields("BudSoundID").Value)
                         Dim Alert As New frmAlertBud
                         Alert.Show()
                     End If

@@ -96,7 +96,10 @@ Public Class ApplicationTests
         Assert.True(Marked())
     End Sub
 
-    ''' <summary>A one-time entry added through frmAddApp is listed, starts at its minute and at "start now".</summary>
+    ''' <summary>
+    ''' A one-time entry added through frmAddApp is listed, starts at "start now" and at its minute,
+    ''' also when its sound has been deleted since, and is deleted after a Yes in any culture.
+    ''' </summary>
     <Fact>
     Public Sub OneTimeEntryStartsAtItsMinuteAndOnStartNow()
         AwayFromMinuteEnd()
@@ -118,8 +121,13 @@ Public Class ApplicationTests
         Main.cnmnuAppStartNow.PerformClick()
         Assert.True(Marked())
         IO.File.Delete(Mark)
-        Scalar("UPDATE Applications SET AppOneTime=AppOneTime-1.0/1440")
+        Scalar("UPDATE Applications SET AppOneTime=AppOneTime-1.0/1440, AppSoundID=1")
         Tick(Main.TimerApp)
         Assert.True(Marked())
+        Main.ListApp.Items(0).Selected = True
+        Answer(DialogResult.Yes)
+        Main.cnmnuDelApp.PerformClick()
+        Assert.Equal("Delete external application '/usr/bin/touch' start?", LastMessage)
+        Assert.Empty(Listed(Main.ListApp))
     End Sub
 End Class

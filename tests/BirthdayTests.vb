@@ -86,7 +86,10 @@ Public Class BirthdayTests
         Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM Birthday"))
     End Sub
 
-    ''' <summary>At start: "today" and "near" alerts for birthdays to be reminded of, none for the rest.</summary>
+    ''' <summary>
+    ''' At start: "today" and "near" alerts for birthdays to be reminded of, none for the rest; with
+    ''' sounds on, each plays the tune from the program's folder.
+    ''' </summary>
     <Fact>
     Public Sub StartAlertsTodayAndNearButNotRemindOff()
         Fresh("en-US")
@@ -94,10 +97,12 @@ Public Class BirthdayTests
         AddBirthday("Boris", Today.AddDays(3).AddYears(-40))
         AddBirthday("Cyril", Today.AddYears(-50), False)
         AddBirthday("Dana", Today.AddDays(10).AddYears(-20))
+        PlaySounds = True
         Dim Main As New frmTab
         Main.Show()
         Main.TabControl1.SelectedTab = Main.tbBirthday
         Dim Alerts = OpenForms("frmBirthAlert").Select(Function(F) DirectCast(F, frmBirthAlert).lblName.Text & ": " & F.Text)
         Assert.Equal({"Anna: Birthday today!!!", "Boris: Birthday is near"}, Alerts)
+        Assert.All(OpenForms("frmBirthAlert"), Sub(F) Assert.StartsWith(Application.StartupPath, DirectCast(F, frmBirthAlert).mp1.FileName))
     End Sub
 End Class

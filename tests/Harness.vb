@@ -6,7 +6,7 @@ Imports Mono.Data.Sqlite
 ''' <summary>
 ''' What every test starts from: the windows of the test before closed, a fresh budilnik.mdb made
 ''' from the schema beside the runner (Application.StartupPath), and the UI culture. Under a
-''' culture other than en-US, cs-CZ and ru-RU the program shows no message box.
+''' culture other than en-US, cs-CZ and ru-RU the program shows no information message box.
 ''' </summary>
 Public Module Harness
     Public LastMessage As String

@@ -94,7 +94,7 @@ Public Class TaskTests
 
     ''' <summary>
     ''' The minute check opens an alert for a task due this minute, not for one due in another
-    ''' minute nor for one that is done.
+    ''' minute nor for one that is done; with sounds on, also when the task's sound has been deleted.
     ''' </summary>
     <Fact>
     Public Sub TimerAlertsOnlyTheTaskDueThisMinute()
@@ -105,8 +105,10 @@ Public Class TaskTests
         Main.cnmnuDone.PerformClick()
         AddTask(Main, "next minute", Now.AddMinutes(1))
         AddTask(Main, "due now", Now)
+        PlaySounds = True
+        Scalar("DELETE FROM Sounds")
         Tick(Main.Timer1)
-        Assert.Equal({"due now"}, OpenForms("frmAlert").Select(Function(F) DirectCast(F, frmAlert).txtOrder.Text))
+        Assert.Equal({"due now"}, OpenForms("frmAlert").Where(Function(F) F.Visible).Select(Function(F) DirectCast(F, frmAlert).txtOrder.Text))
     End Sub
 
     ''' <summary>Done in an alert that the minute check opened takes the task out of "Not done" at once.</summary>
