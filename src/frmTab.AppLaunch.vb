@@ -110,23 +110,23 @@ Partial Public Class frmTab
         End If
 
         ' The database file is read from the program's startup folder.
-        Dim asd As New ADODB.Connection
+        Dim CN As New ADODB.Connection
 
-        Dim base As String = ""
+        Dim ConnStr As String = ""
 
-        base = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\budilnik.mdb;" & _
+        ConnStr = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\budilnik.mdb;" & _
     "Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
 
         Try
 
-            asd.Open(base)
+            CN.Open(ConnStr)
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
 
-        Rs.Open(recordSource, asd, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Rs.Open(recordSource, CN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If Rs.EOF = False Then
 
@@ -134,11 +134,11 @@ Partial Public Class frmTab
                 Dim AppPath As String = Trim(Rs.Fields("AppPath").Value)
                 Dim AppParameters As String = Trim(Rs.Fields("AppParameters").Value)
                 ' AppSoundID is the position in the sound list; a position past it gives no sound.
-                Dim Bsn As String = SoundFile(Rs.Fields("AppSoundID").Value)
+                Dim SoundPath As String = SoundFile(Rs.Fields("AppSoundID").Value)
 
                 ' Each row triggers its own AppStart call, so one minute can launch several
                 ' programs in turn.
-                AppStart(AppPath, AppParameters, Bsn)
+                AppStart(AppPath, AppParameters, SoundPath)
 
                 Rs.MoveNext()
 
@@ -147,7 +147,7 @@ Partial Public Class frmTab
         End If
 
         Rs.Close()
-        asd.Close()
+        CN.Close()
 
     End Sub
 
@@ -163,32 +163,32 @@ Partial Public Class frmTab
         ' therefore do not affect the match.
         Dim recordSource = "SELECT*FROM Applications WHERE AppReg=False AND DATEDIFF('d',AppOneDate,'" & CDate(Now.ToShortDateString) & "')=0 AND DateDiff('n',AppOneTime,'" & CDate(Now.ToShortTimeString) & "')=0 "
 
-        Dim asd As New ADODB.Connection
+        Dim CN As New ADODB.Connection
 
-        Dim base As String = ""
+        Dim ConnStr As String = ""
 
-        base = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\budilnik.mdb;" & _
+        ConnStr = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\budilnik.mdb;" & _
     "Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
 
         Try
 
-            asd.Open(base)
+            CN.Open(ConnStr)
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
 
-        Rs.Open(recordSource, asd, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Rs.Open(recordSource, CN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If Rs.EOF = False Then
 
             Do Until Rs.EOF
                 Dim AppPath As String = Trim(Rs.Fields("AppPath").Value)
                 Dim AppParameters As String = Trim(Rs.Fields("AppParameters").Value)
-                Dim Bsn As String = SoundFile(Rs.Fields("AppSoundID").Value)
+                Dim SoundPath As String = SoundFile(Rs.Fields("AppSoundID").Value)
 
-                AppStart(AppPath, AppParameters, Bsn)
+                AppStart(AppPath, AppParameters, SoundPath)
 
                 Rs.MoveNext()
 
@@ -197,25 +197,25 @@ Partial Public Class frmTab
         End If
 
         Rs.Close()
-        asd.Close()
+        CN.Close()
 
     End Sub
 
     ''' <summary>
     ''' Launches one program and, if enabled, plays its sound.
     ''' </summary>
-    Function AppStart(ByVal AppPat As String, ByVal AppPar As String, ByVal Bsn As String) As Integer
+    Sub AppStart(ByVal AppPath As String, ByVal AppParameters As String, ByVal SoundPath As String)
 
         Try
 
             ' Parameters are passed only when the trimmed value from the database is non-empty.
-            If AppPar = "" Then
+            If AppParameters = "" Then
 
-                Dim sProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start(AppPat)
+                System.Diagnostics.Process.Start(AppPath)
 
             Else
 
-                Dim sProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start(AppPat, AppPar)
+                System.Diagnostics.Process.Start(AppPath, AppParameters)
 
             End If
 
@@ -228,7 +228,7 @@ Partial Public Class frmTab
                 Try
 
                     mpApp.AutoRewind = False
-                    mpApp.FileName = Bsn
+                    mpApp.FileName = SoundPath
                     mpApp.Play()
 
                 Catch ex As Exception
@@ -242,7 +242,7 @@ Partial Public Class frmTab
             MessageBox.Show(eX.ToString, "", MessageBoxButtons.OK, MessageBoxIcon.Stop)
         End Try
 
-    End Function
+    End Sub
 
     ''' <summary>
     ''' Both menu items are enabled only while at least one list item is selected. Deleting and
