@@ -8,8 +8,8 @@ Partial Public Class frmTab
     ''' disabled first, and this method never re-enables them, not even on No or an empty path.
     ''' </summary>
     Private Sub btnEditApp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditApp.Click
-        Dim BD As ADODB.Connection
-        Dim STROKASPROSA As String
+        Dim CN As ADODB.Connection
+        Dim SQL As String
         Dim RS As ADODB.Recordset
         Dim ConStr As String
         Dim UserSelect As DialogResult = DialogResult.No
@@ -29,20 +29,19 @@ Partial Public Class frmTab
             ' Column 1 of the selected item holds the AppID and column 3 the name shown in the
             ' prompts. This needs at least one selected item, and CInt throws if column 1 is not
             ' numeric.
-            STROKASPROSA = "SELECT*FROM Applications WHERE AppID=" & CInt(ListAppReg.SelectedItems.Item(0).SubItems(1).Text)
-            BD = New ADODB.Connection
-            ConStr = ""
+            SQL = "SELECT*FROM Applications WHERE AppID=" & CInt(ListAppReg.SelectedItems.Item(0).SubItems(1).Text)
+            CN = New ADODB.Connection
             ConStr = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\budilnik.mdb;Jet OLEDB:Database Password=<DB_PASSWORD>"
             ' An Open error is shown and the edit stops there.
             Try
-                BD.Open(ConStr)
+                CN.Open(ConStr)
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End Try
             ' A dynamic cursor with optimistic locking makes the row writable. The field changes
             ' reach the table only at RS.Update.
-            RS.Open(STROKASPROSA, BD, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            RS.Open(SQL, CN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             RS.Fields("AppAct").Value = ckAppAct.Checked
             ' Stores the list position, not an ID, so the saved sound depends on the combo's item
             ' order.
@@ -66,7 +65,7 @@ Partial Public Class frmTab
             If dt6.Checked = True Then RS.Fields("AppTime6").Value = dt6.Value.ToShortTimeString Else RS.Fields("AppTime6").Value = "0:00"
             RS.Update()
             RS.Close()
-            BD.Close()
+            CN.Close()
             ' Reloads the list from the table so it shows the saved row.
             ListAppReg_Fill()
         End If
@@ -77,9 +76,9 @@ Partial Public Class frmTab
     ''' Deletes the selected entry after a Yes. It exits silently when nothing is selected.
     ''' </summary>
     Private Sub DelAppReg()
-        Dim BD As ADODB.Connection
+        Dim CN As ADODB.Connection
         Dim RS As ADODB.Recordset
-        Dim STROKASPROSA As String
+        Dim SQL As String
         Dim ConStr As String
         Dim UserSelect As DialogResult = DialogResult.No
         If ListAppReg.SelectedItems.Count < 1 Then Exit Sub
@@ -88,22 +87,20 @@ Partial Public Class frmTab
         If System.Threading.Thread.CurrentThread.CurrentUICulture.ToString() = "ru-RU" Then UserSelect = MessageBox.Show("Удалить запуск внешнего приложения '" & ListAppReg.SelectedItems.Item(0).SubItems(3).Text & "' ?", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If UserSelect = DialogResult.No Then Exit Sub
         RS = New ADODB.Recordset
-        STROKASPROSA = ""
-        STROKASPROSA = "SELECT*FROM Applications WHERE AppID=" & CInt(ListAppReg.SelectedItems.Item(0).SubItems(1).Text)
-        BD = New ADODB.Connection
-        ConStr = ""
+        SQL = "SELECT*FROM Applications WHERE AppID=" & CInt(ListAppReg.SelectedItems.Item(0).SubItems(1).Text)
+        CN = New ADODB.Connection
         ConStr = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\budilnik.mdb;Jet OLEDB:Database Password=<DB_PASSWORD>"
         Try
-            BD.Open(ConStr)
+            CN.Open(ConStr)
         Catch ex As Exception
             MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
-        RS.Open(STROKASPROSA, BD, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        RS.Open(SQL, CN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         RS.Delete()
         RS.Update()
         RS.Close()
-        BD.Close()
+        CN.Close()
         ' Removes the list item directly instead of reloading, which keeps the list in step with
         ' the deleted row.
         ListAppReg.SelectedItems.Item(0).Remove()
