@@ -30,7 +30,7 @@ Public Class frmAlert
             MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
-        MyRecordset.Open(MyQuery, MyConnection, 2, 3)
+        MyRecordset.Open(MyQuery, MyConnection, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         ' A task whose sound has been deleted since finds no row and plays nothing.
         If MyRecordset.EOF = False Then MyFullPath = MyRecordset.Fields("FullPath").Value.ToString
         ' A failed playback is ignored so the reminder text still shows.
@@ -92,9 +92,9 @@ Public Class frmAlert
             MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
-        ' 2 and 3 are the ADODB dynamic cursor and optimistic lock, which are needed so the row
-        ' can be edited and saved by Update.
-        MyRecordset.Open(MyQuery, MyConnection, 2, 3)
+        ' The dynamic cursor and optimistic lock are needed so the row can be edited and saved by
+        ' Update.
+        MyRecordset.Open(MyQuery, MyConnection, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If cmbPeriod.SelectedIndex = 0 Then
             MyRecordset.Fields("RemindDate").Value = CDate(Now.ToShortDateString)
             Try
@@ -205,7 +205,7 @@ Public Class frmAlert
             MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
-        MyRecordset.Open(MyQuery, MyConnection, 2, 3)
+        MyRecordset.Open(MyQuery, MyConnection, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         ' Marks the task done before the form closes.
         MyRecordset.Fields("Done").Value = 1
         MyRecordset.Update()

@@ -34,9 +34,8 @@ Partial Public Class frmTab
             ' SubItems(1) holds the BudID. Text that CLng cannot convert lands in the catch, which
             ' exits without writing.
             strRs = "SELECT*FROM Regular WHERE BudID=" & CLng(ListBud.Items(e.Index).SubItems(1).Text)
-            ' Cursor type 2 is adOpenDynamic and lock type 3 is adLockOptimistic, which make the
-            ' record updatable.
-            rsBud.Open(strRs, conBud, 2, 3)
+            ' The dynamic cursor and optimistic lock make the record updatable.
+            rsBud.Open(strRs, conBud, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         Catch ex As Exception
             conBud.Close()
             Exit Sub
@@ -89,7 +88,7 @@ Partial Public Class frmTab
             MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
-        rSet.Open(strRs, conRs, 2, 3)
+        rSet.Open(strRs, conRs, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         Dim AppPath As String = Trim(rSet.Fields("AppPath").Value)
         Dim AppParameters As String = Trim(rSet.Fields("AppParameters").Value)
         ' AppSoundID is the position in the sound list, so AppSoundID 2 plays FileNames(2); a
@@ -104,9 +103,9 @@ Partial Public Class frmTab
             ' Parameters are trimmed, so all-blank parameters also use the single-argument
             ' overload.
             If AppParameters = "" Then
-                Dim myProcess1 As Process = System.Diagnostics.Process.Start(AppPath)
+                System.Diagnostics.Process.Start(AppPath)
             Else
-                Dim myProcess1 As Process = System.Diagnostics.Process.Start(AppPath, AppParameters)
+                System.Diagnostics.Process.Start(AppPath, AppParameters)
             End If
 
             ' The sound plays only if Process.Start returned without throwing.
@@ -176,7 +175,7 @@ Partial Public Class frmTab
             MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
-        rs.Open(strRs, con, 2, 3)
+        rs.Open(strRs, con, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         ' Delete followed by Update removes the single row matched by AppID.
         rs.Delete()
         rs.Update()
@@ -203,7 +202,7 @@ Partial Public Class frmTab
             MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
-        rs.Open(strRs, conRs, 2, 3)
+        rs.Open(strRs, conRs, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         Dim AppPath As String = Trim(rs.Fields("AppPath").Value)
         Dim AppParameters As String = Trim(rs.Fields("AppParameters").Value)
         ' As above, AppSoundID is a position in FileNames.
@@ -213,9 +212,9 @@ Partial Public Class frmTab
         '------------------------------------запускаем---------------------------
         Try
             If AppParameters = "" Then
-                Dim myProcess1 As Process = System.Diagnostics.Process.Start(AppPath)
+                System.Diagnostics.Process.Start(AppPath)
             Else
-                Dim myProcess1 As Process = System.Diagnostics.Process.Start(AppPath, AppParameters)
+                System.Diagnostics.Process.Start(AppPath, AppParameters)
             End If
 
             If PlaySounds = True Then

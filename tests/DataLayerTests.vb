@@ -17,10 +17,10 @@ Public Class DataLayerTests
         RS.Fields("AppTime1").Value = Now.ToShortTimeString
         RS.Update()
         RS.Close()
-        RS.Open("SELECT*FROM Applications WHERE DATEDIFF('n',AppTime1,'0:00')<>0 AND DATEDIFF('n',AppTime1,'" & CDate(Now.ToShortTimeString) & "')=0", CN, 2, 3)
+        RS.Open("SELECT*FROM Applications WHERE DATEDIFF('n',AppTime1,'0:00')<>0 AND DATEDIFF('n',AppTime1,'" & CDate(Now.ToShortTimeString) & "')=0", CN, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         Assert.False(RS.EOF)
         RS.Close()
-        RS.Open("SELECT*FROM Applications WHERE DATEDIFF('n',AppTime1,'" & CDate(Now.ToShortTimeString).AddMinutes(1) & "')=0", CN, 2, 3)
+        RS.Open("SELECT*FROM Applications WHERE DATEDIFF('n',AppTime1,'" & CDate(Now.ToShortTimeString).AddMinutes(1) & "')=0", CN, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         Assert.True(RS.EOF)
         RS.Close()
         CN.Close()
