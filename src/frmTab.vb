@@ -48,31 +48,31 @@ Partial Public Class frmTab
         If Trim(txtAppPath.Text) = "" Then
             ' A message is shown only for en-US, cs-CZ and ru-RU. Under any other UI culture the
             ' add still stops here, silently.
-            If CType(Thread.CurrentThread.CurrentUICulture.ToString, String) = "en-US" Then _
+            If Thread.CurrentThread.CurrentUICulture.ToString = "en-US" Then _
             MessageBox.Show("Application to run not selected", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            If CType(Thread.CurrentThread.CurrentUICulture.ToString, String) = "cs-CZ" Then _
+            If Thread.CurrentThread.CurrentUICulture.ToString = "cs-CZ" Then _
             MessageBox.Show("Není zvolena žádná aplikace pro spouštění ", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            If CType(Thread.CurrentThread.CurrentUICulture.ToString, String) = "ru-RU" Then _
+            If Thread.CurrentThread.CurrentUICulture.ToString = "ru-RU" Then _
             MessageBox.Show("Не выбрано приложение для запуска", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
         If ckPon.Checked = False And ckVt.Checked = False And ckSr.Checked = False And ckChetv.Checked = False _
         And ckPyat.Checked = False And ckSub.Checked = False And ckVoskr.Checked = False Then
-            If CType(Thread.CurrentThread.CurrentUICulture.ToString, String) = "en-US" Then _
+            If Thread.CurrentThread.CurrentUICulture.ToString = "en-US" Then _
             MessageBox.Show("Not selected application startup day", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            If CType(Thread.CurrentThread.CurrentUICulture.ToString, String) = "cs-CZ" Then _
+            If Thread.CurrentThread.CurrentUICulture.ToString = "cs-CZ" Then _
             MessageBox.Show("Není zvolen den pro spouštění aplikace", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            If CType(Thread.CurrentThread.CurrentUICulture.ToString, String) = "ru-RU" Then _
+            If Thread.CurrentThread.CurrentUICulture.ToString = "ru-RU" Then _
              MessageBox.Show("Не выбран ни один день для запуска приложения", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
         If dt1.Checked = False And dt2.Checked = False And dt3.Checked = False And dt4.Checked = False _
         And dt5.Checked = False And dt6.Checked = False Then
-            If CType(Thread.CurrentThread.CurrentUICulture.ToString, String) = "en-US" Then _
+            If Thread.CurrentThread.CurrentUICulture.ToString = "en-US" Then _
             MessageBox.Show("Not selected application startup time", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            If CType(Thread.CurrentThread.CurrentUICulture.ToString, String) = "cs-CZ" Then _
+            If Thread.CurrentThread.CurrentUICulture.ToString = "cs-CZ" Then _
             MessageBox.Show("Není zvolen čas spouštění aplikace", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            If CType(Thread.CurrentThread.CurrentUICulture.ToString, String) = "ru-RU" Then _
+            If Thread.CurrentThread.CurrentUICulture.ToString = "ru-RU" Then _
             MessageBox.Show("Не установлено время запуска приложения", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
@@ -170,10 +170,10 @@ Partial Public Class frmTab
         ' CurrentValue is the state before the click, so an item that is currently checked is
         ' being cleared and the row becomes inactive.
         If e.CurrentValue = System.Windows.Forms.CheckState.Checked Then
-1:          DB.Fields("AppAct").Value = False
+            DB.Fields("AppAct").Value = False
             If ListAppReg.Items(e.Index).Selected Then ckAppAct.Checked = False
         Else
-2:          DB.Fields("AppAct").Value = True
+            DB.Fields("AppAct").Value = True
             If ListAppReg.Items(e.Index).Selected Then ckAppAct.Checked = True
         End If
         DB.Update()
