@@ -44,12 +44,12 @@ Public Class frmAddBirth
             Dim DbBirth As New ADODB.Connection
 
 
-            Dim connetion3 As String = ""
+            Dim ConnStr As String = ""
 
-            connetion3 = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\budilnik.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
+            ConnStr = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\budilnik.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
 
             Try
-                DbBirth.Open(connetion3) 'krok 1
+                DbBirth.Open(ConnStr)
             Catch eBirth As Exception
                 MessageBox.Show(eBirth.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
@@ -84,12 +84,12 @@ Public Class frmAddBirth
         Dim DbBirthday As New ADODB.Connection
         Dim sTable As String
 
-        Dim connetion3 As String = ""
+        Dim ConnStr As String = ""
 
-        connetion3 = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\budilnik.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
+        ConnStr = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\budilnik.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
 
         Try
-            DbBirthday.Open(connetion3) 'krok 1
+            DbBirthday.Open(ConnStr)
         Catch eBirthday As Exception
             MessageBox.Show(eBirthday.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
@@ -97,7 +97,7 @@ Public Class frmAddBirth
 
         If Add = True Then
 
-            sTable = "Birthday" 'krok 2
+            sTable = "Birthday"
 
             rs.Open(sTable, DbBirthday, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, ADODB.CommandTypeEnum.adCmdUnspecified)
             rs.AddNew()
@@ -111,7 +111,7 @@ Public Class frmAddBirth
                 rs.Fields("RemindMe").Value = 0
             End If
 
-            rs.Update() 'krok 3
+            rs.Update()
             rs.Close()
         Else
             Dim sSQL As String = "SELECT*FROM Birthday WHERE BirthID=" & BirthID 'FROM - od -> databazove tabulky , where podminka 
@@ -129,7 +129,7 @@ Public Class frmAddBirth
             rs.Close()
         End If
 
-        DbBirthday.Close() 'krok 4
+        DbBirthday.Close()
         ' The form closes only after the row is written and the connection is closed.
         Me.Close()
 
