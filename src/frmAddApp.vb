@@ -57,8 +57,8 @@ Public Class frmAddApp
   End Sub
 
   Private Sub mnuSounds_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSounds.Click
-    Dim f2 As New budilnik.frmSounds
-    f2.ShowDialog()
+    Dim SoundsForm As New budilnik.frmSounds
+    SoundsForm.ShowDialog()
     ' Reload, since the sound list may have been edited in the dialog.
     cmbSound_Fill()
   End Sub
@@ -103,10 +103,10 @@ Public Class frmAddApp
   End Sub
 
   Private Sub cmbSound_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSound.SelectedIndexChanged
-    Dim strSoundID As String = ""
-    strSoundID = FileNames(cmbSound.SelectedIndex)
+    Dim SoundPath As String = ""
+    SoundPath = FileNames(cmbSound.SelectedIndex)
     Try
-      mp1.FileName = strSoundID
+      mp1.FileName = SoundPath
     Catch a As Exception
 
     End Try

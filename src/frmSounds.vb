@@ -53,17 +53,17 @@ Public Class frmSounds
         Dim rsAlarm As New Recordset
         Dim sql_str As String = ""
         sql_str = "SELECT*FROM Sounds ORDER BY SoundID"
-        Dim con2 As New Connection
+        Dim con As New Connection
         Dim connectstring As String = ""
         connectstring = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & _
         Application.StartupPath & "\budilnik.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
         Try
-            con2.Open(connectstring)
+            con.Open(connectstring)
         Catch ex As Exception
             MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
-        rsAlarm.Open(sql_str, con2, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        rsAlarm.Open(sql_str, con, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         Dim item As ListViewItem
         Do Until rsAlarm.EOF
             ' "item1" fills the hidden Ck column, and the three fields follow as subitems 1 to 3.
@@ -75,7 +75,7 @@ Public Class frmSounds
             rsAlarm.MoveNext()
         Loop
         rsAlarm.Close()
-        con2.Close()
+        con.Close()
     End Sub
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
@@ -97,25 +97,25 @@ Public Class frmSounds
         Dim arr() As String = Split(fName, "\")
         file_name = arr(arr.Length - 1)
 
-        Dim con2 As New Connection
+        Dim con As New Connection
         Dim connectstring As String = ""
         connectstring = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & _
         Application.StartupPath & "\budilnik.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
         Try
-            con2.Open(connectstring)
+            con.Open(connectstring)
         Catch ex As Exception
             MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
         ' A bare table name opens the whole Sounds table so AddNew can append a row.
         sql_str = "Sounds"
-        rsAlarm.Open(sql_str, con2, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        rsAlarm.Open(sql_str, con, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         rsAlarm.AddNew()
         rsAlarm.Fields.Item("SoundFileName").Value = file_name
         rsAlarm.Fields.Item("FullPath").Value = fName
         rsAlarm.Update()
         rsAlarm.Close()
-        con2.Close()
+        con.Close()
 
         Dim item As ListViewItem
         item = New ListViewItem("item1", 0)
@@ -150,22 +150,22 @@ Public Class frmSounds
         End If
         ' Quotes are doubled, so a name like it's.wav becomes 'it''s.wav' in the SQL literal.
         sql_str = "SELECT*FROM Sounds WHERE FullPath='" & Replace(List1.SelectedItems(0).SubItems(3).Text, "'", "''") & "'"
-        Dim con2 As New Connection
+        Dim con As New Connection
         Dim connectstring As String = ""
         connectstring = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & _
         Application.StartupPath & "\budilnik.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
         Try
-            con2.Open(connectstring)
+            con.Open(connectstring)
         Catch ex As Exception
             MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
 
-        rsAlarm.Open(sql_str, con2, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        rsAlarm.Open(sql_str, con, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         ' Delete removes only the current record, which is the first row with that path.
         rsAlarm.Delete()
         rsAlarm.Close()
-        con2.Close()
+        con.Close()
         List1.SelectedItems(0).Remove()
     End Sub
 
