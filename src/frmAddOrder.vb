@@ -189,7 +189,6 @@ Public Class frmAddOrder
             End If
 
             Dim Recordset As New ADODB.Recordset
-            Dim TimeParts() As String = Split(CStr(CDate(CDate(Me.dtTime.Text).ToShortTimeString).ToOADate), ",")
 
             ' Edits the single row matching OrderID. Update writes the changed fields back to it.
             Dim SQL As String = "SELECT*FROM Orders WHERE OrderID=" & OrderID
